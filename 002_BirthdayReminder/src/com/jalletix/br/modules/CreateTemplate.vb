@@ -1,0 +1,71 @@
+Imports System.Diagnostics
+Namespace com.jalletix.br.modules
+''' <summary>
+''' Class to facilitate users to create an import template to import their events
+''' </summary>
+''' <remarks></remarks>
+Public Class CreateTemplate
+
+    ''' <summary>
+    ''' Set on the UI thread before the worker starts, then read by ExportTemplate.
+    ''' </summary>
+    Dim templateName As String
+
+    ''' <summary>
+    ''' Saves default template on file. Default template has some columns and sample data filled
+    ''' </summary>
+    ''' <remarks></remarks>
+    Public Sub CreateImportTemplate()
+        frmController.TemplateDialog.Filter = "Excel Sheet|*.xls"
+        frmController.TemplateDialog.Title = "Select path for Import Template"
+        frmController.TemplateDialog.ShowDialog()
+        templateName = frmController.TemplateDialog.FileName
+        ' An empty file name skips creation.
+        If (templateName <> "") Then
+            frmController.StatusStrip.Items.Item(0).Text = "Creating Template..."
+            ' Excel work runs on its own thread. ExportTemplate sets the final status text, either
+            ' success or the error, replacing the text set below.
+            Dim newThread As Threading.Thread = New Threading.Thread(New Threading.ThreadStart(AddressOf ExportTemplate))
+            newThread.Start()
+            frmController.StatusStrip.Items.Item(0).Text = "Template created at " + templateName
+        End If
+    End Sub
+    Private Sub ExportTemplate()
+        On Error GoTo errH
+        frmController.Cursor = Cursors.WaitCursor
+
+        Dim xlApp As Excel.Application = New Excel.ApplicationClass
+        Trace.TraceInformation("Template name: " + templateName)
+        ' Cells and Columns on the application act on the active sheet, which is the first sheet
+        ' of the workbook added here. The Add must therefore come before any writes.
+        Dim XlBook As Excel.Workbook = xlApp.Workbooks.Add
+
+        xlApp.Columns("C:C", System.Reflection.Missing.Value).NumberFormat = "General"
+        ' This header order must match NAME_COLUMN to EMAIL_COLUMN in Constants.
+        xlApp.Cells(1, 1).FormulaR1C1 = "Name"
+        xlApp.Cells(1, 2).FormulaR1C1 = "Event"
+        xlApp.Cells(1, 3).FormulaR1C1 = "Date"
+        xlApp.Cells(1, 4).FormulaR1C1 = "Contact No."
+        xlApp.Cells(1, 5).FormulaR1C1 = "Email"
+        xlApp.Cells(2, 1).FormulaR1C1 = "Example Name (Please don't delete this row)"
+        xlApp.Cells(2, 2).FormulaR1C1 = "Birthday"
+        xlApp.Cells(2, 3).FormulaR1C1 = "01/01/2006"
+        xlApp.Cells(2, 4).FormulaR1C1 = "989000000"
+        xlApp.Cells(2, 5).FormulaR1C1 = "support@reminders.example"
+
+        XlBook.SaveAs(templateName)
+        ' Excel is left open and visible so the user can fill in the saved template.
+        xlApp.Visible = True
+        frmController.Cursor = Cursors.Default
+        Trace.TraceInformation("Completed everything")
+        frmController.StatusStrip.Items.Item(0).Text = "Template created at " + templateName
+        Exit Sub
+' Every error lands here, and the cursor is reset so the form does not stay in wait mode.
+errH:
+        Trace.TraceWarning(Err.Description)
+        frmController.StatusStrip.Items.Item(0).Text = Err.Description
+        frmController.Cursor = Cursors.Default
+    End Sub
+
+End Class
+End Namespace
