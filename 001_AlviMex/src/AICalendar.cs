@@ -947,8 +947,8 @@ namespace AlviMex
             Region outlineRegion = new Region(outlinePath);
             LinearGradientBrush brush = new LinearGradientBrush(new Rectangle(0, 0, w, h), this._ToColorB, this._FromColorB, LinearGradientMode.ForwardDiagonal);
 
-            float[] factors = { 2.0f };
-            float[] positions = { 5f, 11f };
+            float[] factors = { 0f, 1f };
+            float[] positions = { 0f, 1f };
 
             Blend oBlend = new Blend();
             oBlend.Factors = factors;
@@ -1076,8 +1076,19 @@ namespace AlviMex
             base.WndProc(ref messg);
         }
         #region IMPORT
-        [DllImport("user32.dll", CharSet = CharSet.Auto)]
-        public static extern int PostMessage(IntPtr hWnd, int wMsg, int wParam, int lParam);
+        // Stands in for user32.dll's PostMessage, which Mono lacks: the message is queued on the
+        // control's thread and delivered through its window target, as a posted message is.
+        public static int PostMessage(IntPtr hWnd, int wMsg, int wParam, int lParam)
+        {
+            Control target = Control.FromHandle(hWnd);
+            if (target == null) return 0;
+            target.BeginInvoke((MethodInvoker)delegate
+            {
+                Message messg = Message.Create(hWnd, wMsg, (IntPtr)wParam, (IntPtr)lParam);
+                target.WindowTarget.OnMessage(ref messg);
+            });
+            return 1;
+        }
         #endregion
         #endregion
 
