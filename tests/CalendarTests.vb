@@ -1,12 +1,6 @@
 Imports AlviMex
 
 Public Class CalendarTests
-    Private Shared Sub Pump()
-        For i As Integer = 1 To 20
-            Application.DoEvents()
-        Next
-    End Sub
-
     Private Shared Sub Click(ByVal target As Control)
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, New Object() {EventArgs.Empty})
     End Sub

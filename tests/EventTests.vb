@@ -1,0 +1,141 @@
+Imports BirthdayReminderUtil.com.jalletix.br.bo
+Imports BirthdayReminderUtil.com.jalletix.br.dvo
+Imports BirthdayReminderUtil.com.jalletix.br.util
+Imports BirthdayReminderUtil.BirthdayReminderDataSetTableAdapters
+
+Public Class EventTests
+    Public Sub New()
+        ReloadEvents()
+        IniUtil.GetInstance(DataFolder).GetConfiguration().WeekendCompensation = True
+    End Sub
+
+    Private Shared Function NewEvent(ByVal name As String, ByVal eventDate As Date, Optional ByVal remindOn As Integer = 0, Optional ByVal eventType As String = "Birthday") As EventBO
+        Dim dvo As New AddUpdateDVO
+        dvo.EventName = name
+        dvo.EventType = eventType
+        dvo.EventDate = eventDate
+        dvo.UseEventYear = True
+        dvo.RemindMe = remindOn
+        dvo.EventEmailAddress = name & "@example.org"
+        Return EventBO.CreateUsingDVO(dvo)
+    End Function
+
+    Private Shared Function Names(ByVal events As EventBO()) As String()
+        If events Is Nothing Then Return New String() {}
+        Return events.Select(Function(e) e.eventName).ToArray()
+    End Function
+
+    ''' <summary>A date this year, days away from today, on the side that stays in this year.</summary>
+    Private Shared Function InYear(ByVal days As Integer) As Date
+        If Date.Today.AddDays(days).Year <> Date.Today.Year Then days = -days
+        Return Date.Today.AddDays(days)
+    End Function
+
+    <Fact>
+    Public Sub AddedUpdatedAndDeletedEventsReachTheDatabaseWithTheirIds()
+        Dim one As EventBO = NewEvent("Store One", New Date(1980, 3, 4))
+        Assert.True(one.Save(False))
+        Dim list As EventBO() = {NewEvent("Store Two", New Date(1990, 5, 6)), NewEvent("Store Three", New Date(2000, 7, 8))}
+        Assert.True(EventBO.AddList(list))
+        one.contactNumber = "555-0101"
+        Assert.True(one.Save(True))
+        Assert.True(list(0).Delete())
+
+        ReloadEvents()
+        Dim stored As EventBO = EventBO.GetEventById(one.personId)
+        Assert.Equal("Store One", stored.eventName)
+        Assert.Equal("555-0101", stored.contactNumber)
+        Assert.Equal(New Date(1980, 3, 4), stored.eventDate)
+        Assert.Equal("Store Three", EventBO.GetEventById(list(1).personId).eventName)
+        Assert.Null(EventBO.GetEventByName("Store Two"))
+        Assert.Equal(0, New BIRTHDAYTableAdapter().GetEventByPersonId(list(0).personId).Count)
+    End Sub
+
+    <Fact>
+    Public Sub ANewEventAfterDeletingTheNewestGetsTheIdTheDatabaseGives()
+        Dim newest As EventBO = NewEvent("Deleted Newest", New Date(1970, 1, 2))
+        newest.Save(False)
+        newest.Delete()
+        ReloadEvents()
+        Dim added As EventBO = NewEvent("After Delete", New Date(1971, 2, 3))
+        added.Save(False)
+
+        Assert.True(added.personId > newest.personId)
+        Dim row As BirthdayReminderUtil.BirthdayReminderDataSet.BIRTHDAYDataTable = New BIRTHDAYTableAdapter().GetEventByPersonId(added.personId)
+        Assert.Equal("After Delete", row(0).Name)
+        added.contactNumber = "555-0199"
+        added.Save(True)
+        ReloadEvents()
+        Assert.Equal("555-0199", EventBO.GetEventById(added.personId).contactNumber)
+    End Sub
+
+    <Fact>
+    Public Sub TodaysEventsAreThoseDueForAReminder()
+        NewEvent("Due Today", Date.Today).Save(False)
+        NewEvent("Due In Window", InYear(3), 3).Save(False)
+        NewEvent("Not Yet Due", InYear(3), 1).Save(False)
+
+        Dim today As String() = Names(New BirthdayReminderUtil.EventUtil().GetTodaysEvents())
+        Assert.Contains("Due Today", today)
+        Assert.Equal(Date.Today.AddDays(3).Year = Date.Today.Year, today.Contains("Due In Window"))
+        Assert.DoesNotContain("Not Yet Due", today)
+    End Sub
+
+    <Fact>
+    Public Sub AWeekendEventIsRemindedEarlierOnlyWithWeekendCompensation()
+        Dim saturday As Date = Date.Today.AddDays((6 - Date.Today.DayOfWeek + 7) Mod 7)
+        If saturday = Date.Today Or saturday.Year <> Date.Today.Year Then Return
+        ' One day beyond the reminder window, on a Saturday.
+        NewEvent("Weekend Event", saturday, (saturday - Date.Today).Days - 1).Save(False)
+        Dim config As ConfigurationDVO = IniUtil.GetInstance(DataFolder).GetConfiguration()
+
+        config.WeekendCompensation = True
+        Assert.Contains("Weekend Event", Names(EventBO.GetUpcomingEvents(0)))
+        config.WeekendCompensation = False
+        Assert.DoesNotContain("Weekend Event", Names(EventBO.GetUpcomingEvents(0)))
+    End Sub
+
+    <Fact>
+    Public Sub UpcomingEventsSpanTheDaysAndTheReminderEitherSide()
+        NewEvent("Upcoming Soon", InYear(5)).Save(False)
+        NewEvent("Upcoming Past", InYear(-5)).Save(False)
+        NewEvent("Upcoming Reminded", InYear(9), 2).Save(False)
+        NewEvent("Upcoming Far", InYear(9)).Save(False)
+        NewEvent("Upcoming Today", Date.Today).Save(False)
+
+        Dim upcoming As String() = Names(New BirthdayReminderUtil.EventUtil().GetUpcomingEvents(7))
+        Assert.Contains("Upcoming Soon", upcoming)
+        Assert.Contains("Upcoming Past", upcoming)
+        Assert.Contains("Upcoming Reminded", upcoming)
+        Assert.DoesNotContain("Upcoming Far", upcoming)
+        Assert.DoesNotContain("Upcoming Today", upcoming)
+    End Sub
+
+    <Fact>
+    Public Sub CalendarAndSearchFindEventsByMonthNameAndType()
+        NewEvent("Calendar Zelda", New Date(1985, 8, 14)).Save(False)
+        NewEvent("Calendar Yann", New Date(1986, 9, 2), eventType:="Anniversary").Save(False)
+
+        Dim august As String() = Names(EventBO.GetCalendarEvents(New Date(Date.Today.Year, 8, 1)))
+        Assert.Contains("Calendar Zelda", august)
+        Assert.DoesNotContain("Calendar Yann", august)
+        Assert.Equal({"Calendar Zelda"}, Names(EventBO.GetSearchedEvents("zeld", Nothing)))
+        Assert.Contains("Calendar Yann", Names(EventBO.GetSearchedEvents("anniv", Nothing)))
+        Assert.DoesNotContain("Calendar Zelda", Names(EventBO.GetSearchedEvents("anniv", Nothing)))
+        Dim september As String() = Names(EventBO.GetSearchedEvents("Septem", Nothing))
+        Assert.Contains("Calendar Yann", september)
+        Assert.DoesNotContain("Calendar Zelda", september)
+    End Sub
+
+    <Fact>
+    Public Sub GiftHintComesFromTheGiftTable()
+        Dim hint As String = New BirthdayReminderUtil.EventUtil().GetGiftHint("Anyone")
+        Dim adapter As New GIFTTableAdapter()
+        Dim hints As New List(Of String)
+        For id As Integer = 1 To CInt(adapter.GetGiftHintCount())
+            hints.Add(adapter.GetGiftHintDesc(id)(0).GiftDesc)
+        Next
+        Assert.NotEmpty(hints)
+        Assert.Contains(hint, hints)
+    End Sub
+End Class
