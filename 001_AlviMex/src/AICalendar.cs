@@ -1098,7 +1098,8 @@ namespace AlviMex
             _XP,
             _VISTA,
             _AI1,
-            _BUSINESS
+            _BUSINESS,
+            Excel
         }
         #endregion
     }

@@ -609,7 +609,7 @@ Public Class frmController
                         EventListMenu.Items.Add(tsm)
                     End If
                     For i = 0 To total
-                        Dim tsm As New ToolStripMenuItem(events(i).eventType & " Of " & events(i).eventName, Nothing, AddressOf Me.GotoItemHandler, events(i).personId)
+                        Dim tsm As New ToolStripMenuItem(events(i).eventType & " Of " & events(i).eventName, Nothing, AddressOf Me.GotoItemHandler, CStr(events(i).personId))
                         EventListMenu.Items.Add(tsm)
                     Next
                     EventListMenu.Show(Control.MousePosition.X + 16, Control.MousePosition.Y + 16)
@@ -685,7 +685,7 @@ Public Class frmController
                         GoToToolStripMenuItem.DropDownItems.Add(tsm)
                     End If
                     For i = 0 To total
-                        Dim tsm As New ToolStripMenuItem("Update " & events(i).eventName, Nothing, AddressOf Me.GotoItemHandler, events(i).personId)
+                        Dim tsm As New ToolStripMenuItem("Update " & events(i).eventName, Nothing, AddressOf Me.GotoItemHandler, CStr(events(i).personId))
                         GoToToolStripMenuItem.DropDownItems.Add(tsm)
                     Next
                 End If
