@@ -9,28 +9,6 @@ Public Class EventTests
         IniUtil.GetInstance(DataFolder).GetConfiguration().WeekendCompensation = True
     End Sub
 
-    Private Shared Function NewEvent(ByVal name As String, ByVal eventDate As Date, Optional ByVal remindOn As Integer = 0, Optional ByVal eventType As String = "Birthday") As EventBO
-        Dim dvo As New AddUpdateDVO
-        dvo.EventName = name
-        dvo.EventType = eventType
-        dvo.EventDate = eventDate
-        dvo.UseEventYear = True
-        dvo.RemindMe = remindOn
-        dvo.EventEmailAddress = name & "@example.org"
-        Return EventBO.CreateUsingDVO(dvo)
-    End Function
-
-    Private Shared Function Names(ByVal events As EventBO()) As String()
-        If events Is Nothing Then Return New String() {}
-        Return events.Select(Function(e) e.eventName).ToArray()
-    End Function
-
-    ''' <summary>A date this year, days away from today, on the side that stays in this year.</summary>
-    Private Shared Function InYear(ByVal days As Integer) As Date
-        If Date.Today.AddDays(days).Year <> Date.Today.Year Then days = -days
-        Return Date.Today.AddDays(days)
-    End Function
-
     <Fact>
     Public Sub AddedUpdatedAndDeletedEventsReachTheDatabaseWithTheirIds()
         Dim one As EventBO = NewEvent("Store One", New Date(1980, 3, 4))

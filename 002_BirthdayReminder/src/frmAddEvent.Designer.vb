@@ -105,6 +105,8 @@ Partial Class frmAddEvent
         'frmAddEvent
         '
         Me.AcceptButton = Me.cmdSave
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.White
         Me.CancelButton = Me.cmdCancel
         Me.ClientSize = New System.Drawing.Size(725, 459)

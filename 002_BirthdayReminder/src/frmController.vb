@@ -97,7 +97,7 @@ Public Class frmController
         If System.Environment.GetCommandLineArgs().Length > 1 Then
             'App was executed from system startup. Start the app silently in system tray
             frmSplashScreen.Close()
-            Me.Visible = False
+            AddHandler Me.Shown, Sub(s, ev) Me.Hide() 'Load runs inside Show, so the form is hidden once it is shown
             If NotifyIcon.Icon Is Nothing Then
                 NotifyIcon.Icon = My.Resources.icon
             End If
@@ -127,7 +127,7 @@ Public Class frmController
             .ContextMenuStrip = CalendarMenu
         End With
         LoadCalendar(Date.Today)
-        AlertTimer.Enabled = False
+        AlertTimer.Enabled = NotifyIcon.Visible 'Alerts run while the program is in the tray
         StatusStrip.Items(0).Text = "Today is " & Date.Today.Day & "-" & monthNames(Date.Today.Month) & "-" & Date.Today.Year
         If SecuredMainForm() Then
             LoadForm("frmMain")

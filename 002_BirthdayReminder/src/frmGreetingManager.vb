@@ -28,7 +28,6 @@ Public Class frmGreetingManager
             ' The full path is the item key and image key; selection and delete look the file up
             ' by it.
             List_GreetingList.Items.Add(sFile.FullName, sFile.Name, sFile.FullName)
-            tmpImg.Dispose()
         Next
         mydir = Nothing
         myFiles = Nothing
