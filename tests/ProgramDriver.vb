@@ -47,7 +47,7 @@ Public Module ProgramDriver
         Answer("Continue Unregistered")
         If answering IsNot Nothing Then answering()
         Main.Show()
-        Pump()
+        WaitUntil(Function() Not Main.Visible)
         If open Then Main.OpenBirthdayReminderToolStripMenuItem.PerformClick()
         Pump()
         Return Main
@@ -100,6 +100,18 @@ Public Module ProgramDriver
             If Date.Now > deadline Then Throw New TimeoutException()
             Application.DoEvents()
             Threading.Thread.Sleep(20)
+        End While
+    End Sub
+
+    ''' <summary>
+    ''' Waits for a worker of a screen to finish: its buttons come back on, and it still writes
+    ''' its last log line after that.
+    ''' </summary>
+    Public Sub WaitForWorker(ByVal button As Button)
+        WaitUntil(Function() button.Enabled)
+        Dim settled As Date = Date.Now.AddMilliseconds(300)
+        While Date.Now < settled
+            Application.DoEvents()
         End While
     End Sub
 

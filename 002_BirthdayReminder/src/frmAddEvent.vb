@@ -57,7 +57,7 @@ Public Class frmAddEvent
         dvo.UseEventYear = Chk_UseYear.Checked
         dvo.EventEmailAddress = Inp_Email.Text
         dvo.ContactNumber = Inp_ContactNumber.Text
-        dvo.RemindMe = CInt(Inp_RemindOn.Value)
+        dvo.RemindMe = CInt(Val(Inp_RemindOn.Text)) 'Mono's NumericUpDown keeps typed digits in Text only
         dvo.ShowHint = Chk_ShowHint.Checked
         dvo.Photo = photoPath
         dvo.PhotoImage = photoImage

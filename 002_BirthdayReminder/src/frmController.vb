@@ -846,7 +846,7 @@ Public Class frmController
                     End If
                     If result = DialogResult.Yes Then
                         applicationUpdate = True
-                        System.Diagnostics.Process.Start(Application.StartupPath & "\Updater.exe", "-proxyhost:" & status.ProxyServer & " -proxyport:" & status.ProxyPort.ToString & " -proxyuser:" & status.ProxyUser & " -proxypassword:" & com.jalletix.br.modules.EncDec.Decrypt(status.ProxyPassword))
+                        System.Diagnostics.Process.Start(IO.Path.Combine(Application.StartupPath, "Updater.exe"), "-proxyhost:" & status.ProxyServer & " -proxyport:" & status.ProxyPort.ToString & " -proxyuser:" & status.ProxyUser & " -proxypassword:" & com.jalletix.br.modules.EncDec.Decrypt(status.ProxyPassword))
                         Application.Exit()
                     End If
                 Else

@@ -62,7 +62,7 @@ Public Class frmUpdate
             MsgBox("Update Failed. Please check your internet connection and try again later. Error is:" & vbCrLf & ex.Message)
         End Try
         Try
-            Diagnostics.Process.Start(Application.StartupPath & "\Birthday Reminder.exe")
+            Diagnostics.Process.Start(IO.Path.Combine(Application.StartupPath, "Birthday Reminder.exe"))
         Catch ex As Exception
             MsgBox("Unable to start Birthday Reminder. Please start Birthday Reminder manually. Error is:" & vbCrLf & ex.Message)
         End Try
@@ -72,8 +72,8 @@ Public Class frmUpdate
 
     Private Function GetComponentPath(ByVal name As String) As String
         Dim basePath As String = System.IO.Path.GetFullPath(Application.StartupPath)
-        If Not basePath.EndsWith("\") Then
-            basePath &= "\"
+        If Not basePath.EndsWith(IO.Path.DirectorySeparatorChar) Then
+            basePath &= IO.Path.DirectorySeparatorChar
         End If
         Dim fullPath As String = System.IO.Path.GetFullPath(basePath & name)
         If Not fullPath.StartsWith(basePath, StringComparison.OrdinalIgnoreCase) Then

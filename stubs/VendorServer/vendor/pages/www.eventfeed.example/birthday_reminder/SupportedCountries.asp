@@ -1,0 +1,1 @@
+India:en-in#United States:en-us#United Kingdom:en-gb
