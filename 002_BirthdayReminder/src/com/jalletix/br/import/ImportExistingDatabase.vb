@@ -1,11 +1,11 @@
 Option Strict On 
-Imports System.Data.OleDB
+Imports Mono.Data.Sqlite
 Imports System.Data.SqlTypes
 Imports BirthdayReminderUtil.com.jalletix.br.bo
 Imports BirthdayReminderUtil.com.jalletix.br.util
 Namespace com.jalletix.br.import
 ''' <summary>
-''' Reads records from an older program's Jet database through one forward-only reader. The index
+''' Reads records from an exported Birthday Reminder database through one forward-only reader. The index
 ''' arguments are ignored: every getter reads the reader's current row, so callers must call
 ''' MoveNext between records.
 ''' </summary>
@@ -13,8 +13,8 @@ Public Class ImportExistingDatabase
     Implements ImportInterface
 
     Dim lineArray() As String
-    Dim conn As New OleDbConnection
-    Dim SQlReader As OleDbDataReader
+    Dim conn As New SqliteConnection
+    Dim SQlReader As SqliteDataReader
 
 
     Public Function GetContactNumber(ByVal index As Integer) As String Implements ImportInterface.GetContactNumber
@@ -92,7 +92,7 @@ Public Class ImportExistingDatabase
         ' 5 Email, 6 Photo, 7 RemindOn, 8 UseYear, 9 ShowHint, 10 Image. Keep both in step. Date
         ' is bracketed because it is a reserved word in Jet SQL.
         Dim SQlQuery As String = "SELECT PersonId, Name, EventType, [Date], ContactNo, Email, Photo, RemindOn, UseYear, ShowHint, Image FROM BIRTHDAY"
-        Dim command As New OleDbCommand(SQlQuery, conn)
+        Dim command As New SqliteCommand(SQlQuery, conn)
         SQlReader = command.ExecuteReader
         Dim count As Integer = 0
         ' A data reader cannot report its row count in advance, so this first pass only counts and
@@ -124,8 +124,8 @@ Public Class ImportExistingDatabase
     End Function
 
     Public Sub Dbopen(ByVal fileName As String)
-        ' The file name is inserted between single quotes in the connection string.
-        conn.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source='" + fileName + "'"
+        ' The file name is the Data Source of the connection string.
+        conn.ConnectionString = "Data Source=" + fileName
         conn.Open()
     End Sub
     Public Sub Dbclose()
