@@ -19,13 +19,6 @@ Public Class ImportExportTests
         AppDomain.CurrentDomain.SetData("DataDirectory", DataFolder)
     End Sub
 
-    Private Shared Sub Saved(ByVal ParamArray events As EventBO())
-        ReloadEvents()
-        For Each bo As EventBO In events
-            bo.Save(False)
-        Next
-    End Sub
-
     ''' <summary>Runs an import of the file from the menu item; returns the import log.</summary>
     Private Shared Function Import(ByVal menu As ToolStripMenuItem, ByVal file As String) As String
         menu.PerformClick()

@@ -34,13 +34,6 @@ Public Class OnlineTests
                      End Sub)
     End Sub
 
-    Private Shared Sub Saved(ByVal ParamArray events As EventBO())
-        ReloadEvents()
-        For Each bo As EventBO In events
-            bo.Save(False)
-        Next
-    End Sub
-
     Private Shared Function Online(ByVal name As String) As EventBO
         Return OnlineUtil.GetOnlineEvents().FirstOrDefault(Function(e) e.eventName = name)
     End Function

@@ -15,14 +15,6 @@ Public Class ProgramTests
         StopProgram()
     End Sub
 
-    ''' <summary>Saves events in the store, as an earlier run of the program did.</summary>
-    Private Shared Sub Saved(ByVal ParamArray events As EventBO())
-        ReloadEvents()
-        For Each bo As EventBO In events
-            bo.Save(False)
-        Next
-    End Sub
-
     Private Shared Function ShowMenu(ByVal menu As ContextMenuStrip) As ContextMenuStrip
         menu.Show(Main, New System.Drawing.Point(10, 10))
         Pump()

@@ -37,6 +37,14 @@ Public Module TestEnvironment
         GetType(EventDAO).GetField("_instance", BindingFlags.NonPublic Or BindingFlags.Static).SetValue(Nothing, Nothing)
     End Sub
 
+    ''' <summary>Saves events in the store, as an earlier run of the program did.</summary>
+    Public Sub Saved(ByVal ParamArray events As EventBO())
+        ReloadEvents()
+        For Each bo As EventBO In events
+            bo.Save(False)
+        Next
+    End Sub
+
     Public Function NewEvent(ByVal name As String, ByVal eventDate As Date, Optional ByVal remindOn As Integer = 0, Optional ByVal eventType As String = "Birthday") As EventBO
         Dim dvo As New AddUpdateDVO
         dvo.EventName = name

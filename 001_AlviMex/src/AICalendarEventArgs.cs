@@ -3,16 +3,10 @@ namespace AlviMex
     /// <summary>
     /// Carries the day panel that a calendar event (click, double click, drag) is about.
     /// </summary>
-    public class AICalendarEventArgs : System.EventArgs
+    public class AICalendarEventArgs : AIDayPanelEventArgs
     {
-        private AIDayPanel _DayPanel;
-        public AICalendarEventArgs(AIDayPanel aDayPanel)
+        public AICalendarEventArgs(AIDayPanel aDayPanel) : base(aDayPanel)
         {
-            _DayPanel = aDayPanel;
-        }
-        public AIDayPanel DayPanel
-        {
-            get { return _DayPanel; }
         }
     }
 }
