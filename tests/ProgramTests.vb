@@ -75,6 +75,9 @@ Public Class ProgramTests
         Assert.Equal("It's 36th Birthday Of ", mainScreen.Lab_EventDesc.Text)
         Assert.True(mainScreen.Lab_Hint.Visible)
         Assert.NotEqual("", mainScreen.Lab_Hint.Text)
+        mainScreen.Lab_Hint.Text = ""
+        GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(mainScreen.Link_NextHint, New Object() {New LinkLabelLinkClickedEventArgs(mainScreen.Link_NextHint.Links(0))})
+        Assert.NotEqual("", mainScreen.Lab_Hint.Text)
         Assert.True(mainScreen.cmdPrevious.Enabled Or mainScreen.cmdNext.Enabled)
         mainScreen = ShowToday("Main Ben")
         Assert.False(mainScreen.Lab_Hint.Visible)
