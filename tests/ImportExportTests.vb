@@ -137,14 +137,20 @@ Public Class ImportExportTests
     Public Sub AYahooCsvExportComesBackIntoAnotherDatabase()
         Dim anniversary As EventBO = NewEvent("Yh Dee", New Date(1999, 9, 23), eventType:="Anniversary")
         anniversary.contactNumber = "555-0404"
-        Saved(anniversary, NewEvent("Yh Eli", New Date(1984, 5, 20)))
+        Saved(anniversary, NewEvent("Yh Eli", New Date(1984, 5, 20)), NewEvent("Yh Gus", New Date(1990, 1, 2), eventType:="Special Event"))
         StartProgram()
         Dim csv As String = IO.Path.Combine(folder, "yahoo.csv")
         Export(Main.YahooCSVFileToolStripMenuItem, csv)
         Assert.StartsWith("First,Middle,Last,Nickname,Email", IO.File.ReadAllLines(csv)(0))
+        ' Two rows too short to read: each fails, and the rows after them still come in.
+        IO.File.AppendAllText(csv, "Yh Broken" & vbCrLf & "Yh Broken Too" & vbCrLf & """Yh Hal"",,,,hal@example.org" & vbCrLf)
 
         OtherDatabase()
-        Import(Main.YahooContactsFromCSVToolStripMenuItem, csv)
+        Dim log As String = Import(Main.YahooContactsFromCSVToolStripMenuItem, csv)
+        Assert.Equal(2, Text.RegularExpressions.Regex.Matches(log, "Failed\.\.\.").Count)
+        Assert.Equal("hal@example.org", EventBO.GetEventByName("Yh Hal").emailAddress)
+        ' A type without a date column comes back dated today.
+        Assert.Equal(Date.Today, EventBO.GetEventByName("Yh Gus").eventDate)
         Dim dee As EventBO = EventBO.GetEventByName("Yh Dee")
         Assert.Equal({"Anniversary", "555-0404", "Yh Dee@example.org"}, {dee.eventType, dee.contactNumber, dee.emailAddress})
         Assert.Equal(New Date(1999, 9, 23), dee.eventDate)

@@ -183,6 +183,9 @@ Public Class frmImport
 L0:
             UpdateLog("Failed..." & Err.Description & ControlChars.NewLine)
             errors = errors + 1
+            ' Resume ends the handling of this error, so an error in a later row comes to L0 too.
+            Resume NextRow
+NextRow:
         Next
 
 

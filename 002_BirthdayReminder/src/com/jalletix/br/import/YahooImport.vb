@@ -100,7 +100,7 @@ Public Class YahooImport
                 End Try
                 Return dateVar
             Else
-                mydate = CStr(tokens.GetValue(33))
+                mydate = If(tokens.Length > 33, CStr(tokens.GetValue(33)), "")
                 If mydate <> "" Then
                     Dim dateVar As Date = Date.Today()
                     Try
