@@ -200,6 +200,9 @@ Public Class OnlineTests
         Dim folder As String = IO.Path.Combine(DataFolder, "update-" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(folder)
         IO.File.Copy(IO.Path.Combine(Application.StartupPath, "Updater.exe"), IO.Path.Combine(folder, "Updater.exe"))
+        Dim components As String = IO.Path.Combine(server.Folder, "pages", "www.welnerio.com", "birthday_reminder", "components")
+        IO.File.WriteAllText(IO.Path.Combine(components, "readme.txt"), "What is new in this update.")
+        IO.File.WriteAllBytes(IO.Path.Combine(components, "greetings.dat"), New Byte(20000) {})
         Dim start As New ProcessStartInfo("mono", """" & IO.Path.Combine(folder, "Updater.exe") & """ -proxyhost:127.0.0.1 -proxyport:" & server.Port & " -proxyuser: -proxypassword:")
         start.UseShellExecute = False
         Using updater As Process = Process.Start(start)
@@ -209,7 +212,6 @@ Public Class OnlineTests
                 If Not updater.HasExited Then updater.Kill()
             End Try
         End Using
-        Dim components As String = IO.Path.Combine(server.Folder, "pages", "www.welnerio.com", "birthday_reminder", "components")
         Assert.NotEmpty(IO.Directory.GetFiles(components))
         For Each component As String In IO.Directory.GetFiles(components)
             Assert.Equal(IO.File.ReadAllBytes(component), IO.File.ReadAllBytes(IO.Path.Combine(folder, IO.Path.GetFileName(component))))

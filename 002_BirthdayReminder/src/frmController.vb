@@ -1076,6 +1076,7 @@ Public Class frmController
             bytesRead = responseStream.Read(bArray, 0, bArray.Length)
             totalRead += bytesRead
         Loop
+        wResp.Close()
         Dim jfile As New System.IO.FileInfo(path)
         Dim theFile As Stream = Nothing
         If Not jfile.Exists Then

@@ -42,6 +42,7 @@ Public Class OnlineUtil
             numBytesToRead -= n
 
         End While
+        filestream.Close()
 
         Dim out As String
         out = System.Text.Encoding.ASCII.GetString(bytes)

@@ -15,7 +15,7 @@ Public Class frmUpdate
         End If
     End Sub
 
-    Private Sub frmUpdate_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmUpdate_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Shown
         Dim t As New Threading.Thread(AddressOf UpdateApplication)
         t.Start()
     End Sub
@@ -154,6 +154,7 @@ Public Class frmUpdate
             total += len
             Me.SetMySize(CInt(total / 1024) & " KB")
         Loop
+        filestream.Close()
 
         Dim fil As New System.IO.FileInfo(path)
         Dim outfil As System.IO.FileStream = Nothing
