@@ -203,7 +203,7 @@ Public Class OnlineTests
         Dim components As String = IO.Path.Combine(server.Folder, "pages", "www.welnerio.com", "birthday_reminder", "components")
         IO.File.WriteAllText(IO.Path.Combine(components, "readme.txt"), "What is new in this update.")
         IO.File.WriteAllBytes(IO.Path.Combine(components, "greetings.dat"), New Byte(20000) {})
-        Dim start As New ProcessStartInfo("mono", """" & IO.Path.Combine(folder, "Updater.exe") & """ -proxyhost:127.0.0.1 -proxyport:" & server.Port & " -proxyuser: -proxypassword:")
+        Dim start As New ProcessStartInfo("xvfb-run", "-a mono """ & IO.Path.Combine(folder, "Updater.exe") & """ -proxyhost:127.0.0.1 -proxyport:" & server.Port & " -proxyuser: -proxypassword:")
         start.UseShellExecute = False
         Using updater As Process = Process.Start(start)
             Try

@@ -3,6 +3,7 @@ Imports BirthdayReminderUtil.com.jalletix.br.bo
 Public Class frmSynchronize
     Public Delegate Sub SetTextCallback(ByVal text As String)
     Public Delegate Sub SetEnableButtonsCallback()
+    Public Delegate Function ShowDialogCallback() As DialogResult
 
 #Region " Form Events "
 
@@ -89,7 +90,7 @@ Public Class frmSynchronize
 
                                 ' Yes keeps the local version and uploads it. Any other result
                                 ' takes the online version.
-                                If frmCompareEvents.ShowDialog() = Windows.Forms.DialogResult.Yes Then
+                                If Me.Invoke(New ShowDialogCallback(AddressOf frmCompareEvents.ShowDialog)) = Windows.Forms.DialogResult.Yes Then
                                     'copy localEvent to eventsToSend(sendIndex)
                                     ReDim Preserve eventsToSend(sendIndex)
                                     eventsToSend(sendIndex) = localEvent
