@@ -71,6 +71,30 @@ Public Class EventTests
         Assert.Contains("Weekend Event", Names(EventBO.GetUpcomingEvents(0)))
         config.WeekendCompensation = False
         Assert.DoesNotContain("Weekend Event", Names(EventBO.GetUpcomingEvents(0)))
+
+        ' Nearer than its reminder, it is due on its own day only, not on every weekday before.
+        config.WeekendCompensation = True
+        NewEvent("Near Weekend Event", saturday, 30).Save(False)
+        Assert.DoesNotContain("Near Weekend Event", Names(EventBO.GetUpcomingEvents(Date.Today, 0)))
+    End Sub
+
+    <Fact>
+    Public Sub EventsOn29FebruaryAndEarlyJanuaryAreFoundInEveryYear()
+        Dim dvo As New AddUpdateDVO
+        dvo.EventName = "Leap Day"
+        dvo.EventType = "Birthday"
+        dvo.EventDate = New Date(2000, 2, 29)
+        EventBO.CreateUsingDVO(dvo).Save(False)
+        NewEvent("Leap Year Born", New Date(2004, 2, 29)).Save(False)
+        NewEvent("New Year Born", New Date(1990, 1, 1), 365).Save(False)
+        ReloadEvents()
+
+        Dim february As String() = Names(EventBO.GetCalendarEvents(New Date(Date.Today.Year, 2, 1)))
+        Assert.Contains("Leap Day", february)
+        Assert.Contains("Leap Year Born", february)
+        Assert.NotNull(EventBO.GetUpcomingEvents(180))
+        ' A reminder window that reaches into January of next year.
+        Assert.Contains("New Year Born", Names(EventBO.GetUpcomingEvents(0)))
     End Sub
 
     <Fact>
@@ -103,6 +127,7 @@ Public Class EventTests
         Dim september As String() = Names(EventBO.GetSearchedEvents("Septem", Nothing))
         Assert.Contains("Calendar Yann", september)
         Assert.DoesNotContain("Calendar Zelda", september)
+        Assert.Contains("Calendar Zelda", Names(EventBO.GetCalendarEvents(New Date(Date.Today.Year + 1, 8, 1))))
     End Sub
 
     <Fact>
@@ -115,5 +140,6 @@ Public Class EventTests
         Next
         Assert.NotEmpty(hints)
         Assert.Contains(hint, hints)
+        Assert.Equal("", New BirthdayReminderUtil.com.jalletix.br.dao.GiftHintDAO().GetGiftHint(hints.Count + 1))
     End Sub
 End Class

@@ -114,22 +114,30 @@ Public Class ImportExportTests
         IO.File.WriteAllText(csv, "Name,E-mail,Notes" & vbCrLf &
             "Gm Ada,ada@example.org,""Birthday: 1981-02-17" & vbCrLf & "Likes tea""" & vbCrLf &
             ",noname@example.org,Birthday: 1982-03-18" & vbCrLf &
-            "Gm Ben,ben@example.org,Birthday: 1983-04-19" & vbCrLf)
+            "Gm Ben,ben@example.org,Birthday: 1983-04-19" & vbCrLf &
+            """Gm Cal, Jr."",cal@example.org,""Met in Oslo, Norway" & vbCrLf & "Birthday: 1984-05-20""" & vbCrLf)
         StartProgram()
         Dim log As String = Import(Main.GmailContactsFromCSVToolStripMenuItem, csv)
         Assert.Contains("Adding Gm Ada", log)
         Assert.Contains("Failed to add contact 'noname@example.org' due to blank name", log)
-        Assert.Contains("Import Added 2 Events and Updated 0 Events", log)
+        Assert.Contains("Import Added 3 Events and Updated 0 Events", log)
         Assert.Equal(New Date(1981, 2, 17), EventBO.GetEventByName("Gm Ada").eventDate)
         Assert.Equal("ben@example.org", EventBO.GetEventByName("Gm Ben").emailAddress)
+        Assert.Equal("cal@example.org", EventBO.GetEventByName("Gm Cal, Jr.").emailAddress)
+        Assert.Equal(New Date(1984, 5, 20), EventBO.GetEventByName("Gm Cal, Jr.").eventDate)
+        ' A file cut off inside a note.
+        IO.File.WriteAllText(csv, "Name,E-mail,Notes" & vbCrLf & "Gm Dot,dot@example.org,""Birthday: 1985-06-21" & vbCrLf & "Likes")
+        Assert.Contains("Adding Gm Dot", Import(Main.GmailContactsFromCSVToolStripMenuItem, csv))
 
         IO.File.WriteAllText(csv, "First,Last" & vbCrLf & "Gm Cy,cy@example.org" & vbCrLf)
         Assert.Contains("Invalid Gmail CSV File. Please export a proper file from gmail", Import(Main.GmailContactsFromCSVToolStripMenuItem, csv))
 
         Dim exported As String = IO.Path.Combine(folder, "gmail-export.csv")
+        IO.File.WriteAllText(exported, New String("~"c, 100000))
         Export(Main.GmailCSVFileToolStripMenuItem, exported)
         Dim lines As String() = IO.File.ReadAllLines(exported)
-        Assert.Equal("""Name,E-mail,Notes""", lines(0))
+        Assert.Equal("Name,E-mail,Notes", lines(0))
+        Assert.DoesNotContain("~", lines.Last())
         Assert.Contains("Gm Ben,ben@example.org,""Birthday: " & New Date(1983, 4, 19).ToShortDateString() & """", lines)
     End Sub
 

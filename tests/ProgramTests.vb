@@ -68,7 +68,7 @@ Public Class ProgramTests
         Dim ann As EventBO = NewEvent("Main Ann", Date.Today.AddYears(-36))
         ann.showHint = True
         Dim cid As EventBO = NewEvent("Main Cid", InYear(3))
-        Saved(ann, NewEvent("Main Ben", Date.Today, eventType:="Special Event"), cid)
+        Saved(ann, NewEvent("Main Ben", Date.Today, eventType:="Special Event"), cid, NewEvent("Main Leap", New Date(2000, 2, 29), 365))
         StartProgram()
 
         Dim mainScreen As frmMain = ShowToday("Main Ann")
@@ -81,6 +81,11 @@ Public Class ProgramTests
         Assert.True(mainScreen.cmdPrevious.Enabled Or mainScreen.cmdNext.Enabled)
         mainScreen = ShowToday("Main Ben")
         Assert.False(mainScreen.Lab_Hint.Visible)
+        ' Its next anniversary, this year or next, with the days still to go.
+        Dim leapDay As Date = New Date(2000, 2, 29).AddYears(Date.Today.Year - 2000)
+        If leapDay < Date.Today Then leapDay = New Date(2000, 2, 29).AddYears(Date.Today.Year + 1 - 2000)
+        Assert.StartsWith("It's " & (leapDay.Year - 2000), ShowToday("Main Leap").Lab_EventDesc.Text)
+        Assert.DoesNotContain("-", mainScreen.Lab_EventDesc.Text)
 
         Dim upcoming As Integer = mainScreen.Grid_UpcomingEvents.Items.IndexOf("It's Birthday of Main Cid on " & Format(cid.eventDate, "dd-MMM-yyyy"))
         Assert.True(upcoming >= 0)
@@ -139,14 +144,18 @@ Public Class ProgramTests
 
     <Fact>
     Public Sub EventsAreDeletedFromTheTaskPaneTheUpcomingListAndTheSearchResults()
-        Saved(NewEvent("Del Today", Date.Today), NewEvent("Del Soon", InYear(2)), NewEvent("Del Multi One", InYear(40)), NewEvent("Del Multi Two", InYear(41)))
+        Saved(NewEvent("Del Stays", Date.Today), NewEvent("Del Today", Date.Today), NewEvent("Del Soon", InYear(2), 2), NewEvent("Del Multi One", InYear(40)), NewEvent("Del Multi Two", InYear(41)))
         StartProgram()
         ShowToday("Del Today")
         Answer("Yes")
         Main.DELETE_EVENT.PerformClick()
         Assert.Null(EventBO.GetEventByName("Del Today"))
 
+        ' Also one of today's events, while the last of them is on show.
         Dim mainScreen As frmMain = Screen(Of frmMain)()
+        While mainScreen.cmdNext.Enabled
+            mainScreen.cmdNext.PerformClick()
+        End While
         mainScreen.Grid_UpcomingEvents.SelectedIndex = mainScreen.Grid_UpcomingEvents.FindString("It's Birthday of Del Soon")
         Answer("Yes", "No")
         mainScreen.DeleteEventToolStripMenuItem.PerformClick()
@@ -193,7 +202,7 @@ Public Class ProgramTests
     Public Sub TheCalendarMarksTheMonthsEventsAndListsADaysEvents()
         Dim forward As Boolean = Date.Today.Month < 12
         Dim other As Date = New Date(Date.Today.Year, Date.Today.Month, 1).AddMonths(If(forward, 1, -1)).AddDays(9)
-        Saved(NewEvent("Cal Eve", New Date(1990, Date.Today.Month, 11)), NewEvent("Cal Fay", other.AddYears(-20)))
+        Saved(NewEvent("Cal Eve", New Date(1990, Date.Today.Month, 11)), NewEvent("Cal Fay", other.AddYears(-20)), NewEvent("Cal Gus", New Date(1995, 1, 10)))
         StartProgram()
         Dim calendar As AlviMex.AICalendar = Main.BirthdayCalendar
         Dim eleventh As AlviMex.AIDayPanel = calendar.GetPanel(New Date(Date.Today.Year, Date.Today.Month, 11))
@@ -209,6 +218,14 @@ Public Class ProgramTests
         ClickOn(calendar.Controls.Find(If(forward, "btnNextMonth", "btnPriorMonth"), True)(0))
         Assert.Equal(other.Month, calendar.CurrentMonth)
         Assert.Contains("Birthday of Cal Fay", calendar.GetPanel(other).Description)
+
+        While calendar.CurrentYear = Date.Today.Year
+            ClickOn(calendar.Controls.Find("btnNextMonth", True)(0))
+        End While
+        Dim nextYear As AlviMex.AIDayPanel = calendar.GetPanel(New Date(Date.Today.Year + 1, 1, 10))
+        Assert.Contains("Birthday of Cal Gus", nextYear.Description)
+        ClickOn(nextYear.Controls(0))
+        Assert.Contains("Birthday Of Cal Gus", MenuTexts(Main.EventListMenu.Items))
     End Sub
 
     <Fact>

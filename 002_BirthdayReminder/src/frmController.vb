@@ -555,14 +555,14 @@ Public Class frmController
             dayPanel = Nothing
             startDate = startDate.AddDays(1)
         End While
-        dt = New Date(Date.Today.Year, dt.Month, 1)
+        dt = New Date(dt.Year, dt.Month, 1)
         Dim events() As BirthdayReminderUtil.com.jalletix.br.bo.EventBO
         events = BirthdayReminderUtil.com.jalletix.br.bo.EventBO.GetCalendarEvents(dt)
         If Not events Is Nothing AndAlso events.Length > 0 Then
             Dim msg As String = "", i As Integer = 0
             Dim displayDate As Date
             For i = 0 To events.Length - 1
-                displayDate = New Date(Date.Today.Year, events(i).eventDate.Month, events(i).eventDate.Day)
+                displayDate = events(i).eventDate.AddYears(dt.Year - events(i).eventDate.Year)
                 Dim dayPanel As AlviMex.AIDayPanel = BirthdayCalendar.GetPanel(displayDate)
                 If Not dayPanel Is Nothing Then
                     Dim dpa As String() = dayPanel.Description.Split(Chr(13))

@@ -49,9 +49,11 @@ Public NotInheritable Class frmMain
                     Lab_TodaysEvent.Text = "You Have 1 Event Today"
                 End If
                 todaysDate = DateTime.Today
-                currentEventDay = New Date(todaysDate.Year(), currentDisplayedEvent.eventDate.Month(), currentDisplayedEvent.eventDate.Day())
+                currentEventDay = currentDisplayedEvent.eventDate.AddYears(todaysDate.Year() - currentDisplayedEvent.eventDate.Year())
+                If currentEventDay < todaysDate Then currentEventDay = currentDisplayedEvent.eventDate.AddYears(todaysDate.Year() + 1 - currentDisplayedEvent.eventDate.Year())
                 ' Zero for an event on today's date. An event on 14 June seen on 12 June gives 2,
-                ' shown as "(After 2 days)" when remindOn is 2 or more.
+                ' shown as "(After 2 days)" when remindOn is 2 or more; one on 2 January seen on
+                ' 30 December gives 3.
                 timeDifference = currentEventDay - DateTime.Today
 
 
@@ -78,9 +80,9 @@ Public NotInheritable Class frmMain
 
                 If currentDisplayedEvent.useYear Then
                     ' DateDiff with DateInterval.Year counts calendar-year boundaries, not full
-                    ' years. An eventDate of 20 Dec 1990 read on 15 Dec 2024 gives 34, the number
-                    ' of the anniversary due this year.
-                    yearElapsed = DateDiff(DateInterval.Year, currentDisplayedEvent.eventDate, DateAndTime.Today)
+                    ' years. An eventDate of 20 Dec 1990 shown on 15 Dec 2024 gives 34, the number
+                    ' of the anniversary shown.
+                    yearElapsed = DateDiff(DateInterval.Year, currentDisplayedEvent.eventDate, currentEventDay)
 
                     yearElapsedText = CStr(yearElapsed)
                     ' 11, 12 and 13 take "th" even though they end in 1, 2 and 3. Otherwise 21
@@ -128,6 +130,7 @@ Public NotInheritable Class frmMain
                     ' used, so ms is left undisposed here.
                     ms = New System.IO.MemoryStream(currentDisplayedEvent.Photo, 0, currentDisplayedEvent.Photo.Length)
                     ms.Write(currentDisplayedEvent.Photo, 0, currentDisplayedEvent.Photo.Length)
+                    ms.Position = 0
                     Me.Img_EventPicture.Image = System.Drawing.Image.FromStream(ms)
                 Else
                     Me.Img_EventPicture.Image = Me.Img_EventPicture.ErrorImage
@@ -333,6 +336,8 @@ Public NotInheritable Class frmMain
                 ' one of today's events.
                 Call LoadUpcomingEvents()
                 Call DisplayUpcomingEvents()
+                ' The new list of today's events may be shorter than the old index.
+                inst.CurrentDisplayedEvent = 0
                 Call LoadTodaysEvents()
                 Call DisplayCurrentEvent()
                 Grid_UpcomingEvents.Items.Remove(Grid_UpcomingEvents.SelectedItem)

@@ -9,7 +9,7 @@ Public Class GmailExport : Implements ExportInterface
 
     Public Sub Initialise(ByVal fileName As String) Implements ExportInterface.Initialise
         Dim fi As New FileInfo(fileName)
-        file = fi.OpenWrite
+        file = fi.Create
     End Sub
 
     Public Function SaveFile(ByVal fileName As String) As Boolean Implements ExportInterface.SaveFile
@@ -44,7 +44,7 @@ ErrorHandle:
 
     Public Sub WriteHeader() Implements ExportInterface.WriteHeader
 
-        Dim str As String = """Name,E-mail,Notes""" & vbNewLine
+        Dim str As String = "Name,E-mail,Notes" & vbNewLine
         Dim ascii As New ASCIIEncoding
         file.Write(ascii.GetBytes(str), count, ascii.GetByteCount(str))
         count = count + ascii.GetByteCount(str)

@@ -19,6 +19,7 @@ Public Class OnlineExport : Implements ExportInterface
         If status.Contains("Exception") Then
             Throw New Exception(status)
         End If
+        Return True
     End Function
 
     Public Sub WriteBO(ByVal bo As EventBO) Implements ExportInterface.WriteBO

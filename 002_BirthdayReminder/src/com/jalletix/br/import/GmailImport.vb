@@ -16,8 +16,7 @@ Public Class GmailImport
     End Function
 
     Public Function GetEmailAddress(ByVal index As Integer) As String Implements ImportInterface.GetEmailAddress
-        ' Quotes are stripped and the line is split on every comma. A name or note containing a
-        ' comma therefore moves the following fields.
+        ' The line is split on every comma outside quotes, and the quotes are stripped.
         Return GetTokens(CType(lineArray.GetValue(index + 1), String)).GetValue(1)
     End Function
 
@@ -93,15 +92,16 @@ Public Class GmailImport
                     line = line.Replace("""", "")
                     If Not line = "Name,E-mail,Notes" Then
                         ' Only the first line is checked, after its quotes are removed.
+                        objstreamreader.Close()
                         Err.Raise(6000, "GmailImport", "Invalid Gmail CSV File. Please export a proper file from gmail")
                     End If
                 End If
                 ReDim Preserve lineArray(ctr)
                 ' A Notes field that opens with a quote but does not close on this line spans
                 ' several physical lines. These are joined with CrLf until a line ends with a
-                ' quote.
+                ' quote, or the file ends.
                 If IsMultilineString(line) Then
-                    While Not IsEndingLine(line)
+                    While Not IsEndingLine(line) And objstreamreader.Peek() >= 0
                         line += ControlChars.CrLf
                         line += objstreamreader.ReadLine
                     End While
@@ -126,10 +126,18 @@ Public Class GmailImport
     End Function
 
     Private Function GetTokens(ByVal CSVstr As String, Optional ByVal replaceQuote As Boolean = True) As String()
-        If replaceQuote Then
-            CSVstr = CSVstr.Replace("""", "")
-        End If
-        Return CSVstr.Split(",")
+        Dim tokens As New List(Of String), token As String = "", quoted As Boolean = False
+        For Each c As Char In CSVstr
+            If c = """"c Then quoted = Not quoted
+            If c = ","c And Not quoted Then
+                tokens.Add(token)
+                token = ""
+            ElseIf Not (replaceQuote And c = """"c) Then
+                token &= c
+            End If
+        Next
+        tokens.Add(token)
+        Return tokens.ToArray()
     End Function
 
     Public Function GetPhotoImage(ByVal index As Integer) As Byte() Implements ImportInterface.GetPhotoImage

@@ -174,12 +174,8 @@ Public Class EventBO
             boObj.eventDate = dvo.EventDate
         Else
             ' Without the year, the month and day move into the current year, so a stored 15 March
-            ' becomes 15 March of this year. A 29 February date throws ArgumentOutOfRangeException
-            ' when the current year is not a leap year.
-            boObj.eventDate = New Date( _
-                DatePart(DateInterval.Year, Today), _
-                DatePart(DateInterval.Month, dvo.EventDate), _
-                DatePart(DateInterval.Day, dvo.EventDate))
+            ' becomes 15 March of this year, and 29 February becomes 28 February in other years.
+            boObj.eventDate = dvo.EventDate.AddYears(DatePart(DateInterval.Year, Today) - dvo.EventDate.Year)
         End If
         boObj.emailAddress = dvo.EventEmailAddress
         boObj.contactNumber = dvo.ContactNumber

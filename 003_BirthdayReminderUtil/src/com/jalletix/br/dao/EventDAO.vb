@@ -97,7 +97,8 @@ Public Class EventDAO
         Dim index As Integer = 0
 
         ' Returns Nothing, not an empty array, when no cached anniversary falls on eventDate.
-        Dim rows As DataRow() = _allEvents2.Select("CheckDate='" + eventDate + "'")
+        ' CheckDate holds this year's anniversary, so eventDate is moved into this year.
+        Dim rows As DataRow() = _allEvents2.Select("CheckDate='" + eventDate.AddYears(Date.Today.Year - eventDate.Year) + "'")
         If rows IsNot Nothing AndAlso rows.Length > 0 Then
             ReDim eventBOList(rows.Length - 1)
             For i As Integer = 0 To rows.Length - 1
@@ -118,8 +119,9 @@ Public Class EventDAO
         For Each row As DataRow In rows
             eventBO = row.Item("bo")
             ' Moves the anniversary into the current year, so dt1 is days until it: negative once
-            ' it has passed.
-            Dim eDate As Date = New Date(DatePart(DateInterval.Year, Date.Today, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1), DatePart(DateInterval.Month, eventBO.eventDate, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1), DatePart(DateInterval.Day, eventBO.eventDate, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1))
+            ' it has passed, except for today's reminders, which look on into next year.
+            Dim eDate As Date = eventBO.eventDate.AddYears(Date.Today.Year - eventBO.eventDate.Year)
+            If days = 0 And eDate < Date.Today Then eDate = eventBO.eventDate.AddYears(Date.Today.Year + 1 - eventBO.eventDate.Year)
             Dim dt1 As TimeSpan = (eDate - Date.Today)
             ' DayOfWeek 6 is Saturday and 0 is Sunday.
             Dim nextWeekday As Boolean = (eDate.DayOfWeek = 6 Or eDate.DayOfWeek = 0)
@@ -155,7 +157,7 @@ Public Class EventDAO
     End Function
 
     ''' <summary>
-    ''' Anniversaries are placed in the current year whatever year dt is in.
+    ''' Anniversaries are placed in dt's year.
     ''' </summary>
     Public Function GetCalendarEvents(ByVal dt As DateTime) As BirthdayReminderUtil.com.jalletix.br.bo.EventBO()
         Dim maxdays As Integer = Date.DaysInMonth(dt.Year, dt.Month)
@@ -166,7 +168,7 @@ Public Class EventDAO
         Dim rows As DataRow() = _allEvents2.Select()
         For Each row As DataRow In rows
             eventBO = row.Item("bo")
-            Dim eDate As Date = New Date(Date.Today.Year, eventBO.eventDate.Month, eventBO.eventDate.Day)
+            Dim eDate As Date = eventBO.eventDate.AddYears(dt.Year - eventBO.eventDate.Year)
             Dim dt1 As TimeSpan = (eDate - dt)
             ' Both ends are included: dt on 1 March with 31 days keeps 1 March through 1 April.
             If dt1.Days <= maxdays And dt1.Days >= 0 Then
@@ -188,7 +190,7 @@ Public Class EventDAO
         Dim rows As DataRow() = _allEvents2.Select()
         For Each row As DataRow In rows
             eventBO = row.Item("bo")
-            Dim eDate As Date = New Date(DatePart(DateInterval.Year, Date.Today, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1), DatePart(DateInterval.Month, eventBO.eventDate, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1), DatePart(DateInterval.Day, eventBO.eventDate, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1))
+            Dim eDate As Date = eventBO.eventDate.AddYears(Date.Today.Year - eventBO.eventDate.Year)
             ' Measured from dt, so positive means the anniversary is before dt.
             Dim dt1 As TimeSpan = dt - eDate
             If days = 0 Then
@@ -197,7 +199,7 @@ Public Class EventDAO
                     ReDim Preserve eventBOList(index)
                     eventBOList.SetValue(eventBO, index)
                     index += 1
-                ElseIf ((eDate.DayOfWeek = 6 Or eDate.DayOfWeek = 0) And ((Math.Abs(dt1.Days) - eventBO.remindOn) < 3) And IniUtil.GetInstance("").GetConfiguration().WeekendCompensation) Then
+                ElseIf ((eDate.DayOfWeek = 6 Or eDate.DayOfWeek = 0) And ((-dt1.Days - eventBO.remindOn) < 3) And ((-dt1.Days - eventBO.remindOn) > 0) And IniUtil.GetInstance("").GetConfiguration().WeekendCompensation) Then
                     If Not (Date.Today.DayOfWeek = 6 Or Date.Today.DayOfWeek = 0) Then
                         ReDim Preserve eventBOList(index)
                         eventBOList.SetValue(eventBO, index)
@@ -264,7 +266,7 @@ Public Class EventDAO
             End If
 
             If dt <> Nothing Then
-                Dim eDate As Date = New Date(DatePart(DateInterval.Year, Date.Today, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1), DatePart(DateInterval.Month, eventBO.eventDate, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1), DatePart(DateInterval.Day, eventBO.eventDate, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1))
+                Dim eDate As Date = eventBO.eventDate.AddYears(Date.Today.Year - eventBO.eventDate.Year)
                 Dim dt1 As TimeSpan = dt - eDate
                 ' Date filter keeps only events whose current-year anniversary falls on dt itself.
                 If Math.Abs(dt1.Days) = 0 Then
@@ -305,7 +307,7 @@ Public Class EventDAO
         If resultSet IsNot Nothing Then
             ' The cache row is added only after the database update, so an exception from Update
             ' leaves the cache untouched.
-            _allEvents2.Rows.Add(New Object() {bo.personId, bo.eventName, bo.eventType, bo.eventDate, New Date(Date.Today.Year, bo.eventDate.Month, bo.eventDate.Day), bo})
+            _allEvents2.Rows.Add(New Object() {bo.personId, bo.eventName, bo.eventType, bo.eventDate, bo.eventDate.AddYears(Date.Today.Year - bo.eventDate.Year), bo})
         End If
         Return True
     End Function
@@ -324,7 +326,7 @@ Public Class EventDAO
                 resultSet.AddBIRTHDAYRow(bo.eventName, bo.eventType, bo.eventDate, bo.contactNumber, bo.emailAddress, bo.photoPath, bo.remindOn, bo.useYear, bo.showHint, bo.Photo)
                 Trace.TraceInformation("Inserted Event in database")
                 bo.personId = NewEventId
-                _allEvents2.Rows.Add(New Object() {bo.personId, bo.eventName, bo.eventType, bo.eventDate, New Date(Date.Today.Year, bo.eventDate.Month, bo.eventDate.Day), bo})
+                _allEvents2.Rows.Add(New Object() {bo.personId, bo.eventName, bo.eventType, bo.eventDate, bo.eventDate.AddYears(Date.Today.Year - bo.eventDate.Year), bo})
             End If
         Next
         adapter.Update(resultSet)
@@ -449,7 +451,7 @@ Public Class EventDAO
         If oneDaySet IsNot Nothing Then
             For i As Integer = 0 To (oneDaySet.Count() - 1)
                 eventBO = MapDBColumesToBO(oneDaySet, i)
-                _allEvents2.Rows.Add(New Object() {eventBO.personId, eventBO.eventName, eventBO.eventType, eventBO.eventDate, New Date(Date.Today.Year, eventBO.eventDate.Month, eventBO.eventDate.Day), eventBO})
+                _allEvents2.Rows.Add(New Object() {eventBO.personId, eventBO.eventName, eventBO.eventType, eventBO.eventDate, eventBO.eventDate.AddYears(Date.Today.Year - eventBO.eventDate.Year), eventBO})
             Next
         End If
 
@@ -458,6 +460,7 @@ Public Class EventDAO
         _NewEventId = adapter.GetLastPersonId()
         oneDaySet.Dispose()
         adapter.Dispose()
+        Return True
     End Function
 
     Public Function GetAllEvents() As BirthdayReminderUtil.com.jalletix.br.bo.EventBO()

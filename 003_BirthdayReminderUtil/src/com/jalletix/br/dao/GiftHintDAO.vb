@@ -10,14 +10,14 @@ Public Class GiftHintDAO
     End Function
     ''' <summary>
     ''' Returns the first row's description, or an empty string when the adapter gives back no
-    ''' table.
+    ''' row.
     ''' </summary>
     Public Function GetGiftHint(ByVal rowId As Integer) As String
         Dim adapter As New BirthdayReminderDataSetTableAdapters.GIFTTableAdapter
         Dim result As String = ""
 
         Dim resultSet As BirthdayReminderDataSet.GIFTDataTable = adapter.GetGiftHintDesc(rowId)
-        If resultSet IsNot Nothing Then
+        If resultSet IsNot Nothing AndAlso resultSet.Count > 0 Then
             result = resultSet(0).GiftDesc
         End If
         Return result
