@@ -152,6 +152,12 @@ Public Class ImportExportTests
         Assert.StartsWith("First,Middle,Last,Nickname,Email", IO.File.ReadAllLines(csv)(0))
         ' Two rows too short to read: each fails, and the rows after them still come in.
         IO.File.AppendAllText(csv, "Yh Broken" & vbCrLf & "Yh Broken Too" & vbCrLf & """Yh Hal"",,,,hal@example.org" & vbCrLf)
+        ' A comma inside a quoted home address.
+        Dim ivy As String() = New String(32) {}
+        ivy(0) = "Yh Ivy"
+        ivy(27) = """1 High St, Flat 2"""
+        ivy(32) = "1970-06-05"
+        IO.File.AppendAllText(csv, String.Join(",", ivy) & vbCrLf)
 
         OtherDatabase()
         Dim log As String = Import(Main.YahooContactsFromCSVToolStripMenuItem, csv)
@@ -163,6 +169,7 @@ Public Class ImportExportTests
         Assert.Equal({"Anniversary", "555-0404", "Yh Dee@example.org"}, {dee.eventType, dee.contactNumber, dee.emailAddress})
         Assert.Equal(New Date(1999, 9, 23), dee.eventDate)
         Assert.Equal("Birthday", EventBO.GetEventByName("Yh Eli").eventType)
+        Assert.Equal({"Birthday", "1970-06-05"}, {EventBO.GetEventByName("Yh Ivy").eventType, EventBO.GetEventByName("Yh Ivy").eventDate.ToString("yyyy-MM-dd")})
         IO.File.WriteAllText(csv, "Name,Email" & vbCrLf)
         Assert.Contains("Invalid Yahoo! CSV File.", Import(Main.YahooContactsFromCSVToolStripMenuItem, csv))
     End Sub

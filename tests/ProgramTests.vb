@@ -292,6 +292,11 @@ Public Class ProgramTests
         manager.cmdAdd.PerformClick()
         Assert.Contains("party.jpg", names())
         Assert.True(IO.File.Exists(added))
+        ' A greeting of the same name is not added twice.
+        AnswerFile(party)
+        Answer("OK")
+        manager.cmdAdd.PerformClick()
+        Assert.Single(names().Where(Function(n) n = "party.jpg"))
 
         manager.List_GreetingList.Items(Array.IndexOf(names(), "party.jpg")).Selected = True
         Pump()

@@ -319,7 +319,7 @@ Public Class frmController
     'Returns    : Boolean (TRUE: alert time Match, FALSE: match fails)
     '--------------------------------------------------
     Private Function CheckTrue(ByVal alertDiff As TimeSpan) As Boolean
-        If alertDiff.Minutes > 0 And alertDiff.Minutes <= 2 And IniUtil.GetInstance(Application.StartupPath).GetConfiguration.PopupAlert Then
+        If Int(alertDiff.TotalMinutes) > 0 And Int(alertDiff.TotalMinutes) <= 2 And IniUtil.GetInstance(Application.StartupPath).GetConfiguration.PopupAlert Then
             Return True
         Else
             Return False

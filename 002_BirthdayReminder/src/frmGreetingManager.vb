@@ -17,7 +17,7 @@ Public Class frmGreetingManager
         Dim myFiles() As FileInfo = mydir.GetFiles("*.jpg")
         Dim sFile As FileInfo
         For Each sFile In myFiles
-            Dim fs As New FileStream(sFile.FullName, FileMode.Open)
+            Dim fs As New FileStream(sFile.FullName, FileMode.Open, FileAccess.Read)
             Dim br As New BinaryReader(fs)
             ' The file is read fully into memory so the image does not hold the file open, which
             ' lets it be deleted later.
@@ -37,8 +37,9 @@ Public Class frmGreetingManager
     Private Sub List_GreetingList_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles List_GreetingList.SelectedIndexChanged
         If List_GreetingList.SelectedItems.Count > 0 Then
             Dim ImgPath As String = List_GreetingList.SelectedItems.Item(0).ImageKey
+            If Img_Preview.Image IsNot Nothing Then Img_Preview.Image.Dispose()
             Img_Preview.Image = Nothing
-            Dim fs As New FileStream(ImgPath, FileMode.Open)
+            Dim fs As New FileStream(ImgPath, FileMode.Open, FileAccess.Read)
             Dim br As New BinaryReader(fs)
             Dim ms As New MemoryStream(br.ReadBytes(CInt(fs.Length)))
             br.Close()
@@ -71,6 +72,8 @@ err:
     End Sub
 
     Private Sub cmdAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAdd.Click
+        ' Any failure while adding is shown in a message box.
+        On Error GoTo err
         OpenFile.Title = "Select the photo..."
         OpenFile.FileName = ""
         OpenFile.ShowDialog()
@@ -78,10 +81,13 @@ err:
         ' cancelled.
         If OpenFile.FileName <> "" Then
             Dim fInfo As New FileInfo(OpenFile.FileName)
-            ' Throws if a greeting with the same file name already exists.
+            ' Fails if a greeting with the same file name already exists.
             fInfo.CopyTo(Application.StartupPath & "\greetings\" & fInfo.Name)
             InitForm()
         End If
+        Exit Sub
+err:
+        MsgBox(Err.Description, MsgBoxStyle.Critical, "Error")
     End Sub
 
 

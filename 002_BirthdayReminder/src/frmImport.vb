@@ -251,8 +251,8 @@ L1:     instance.Cleanup()
         dataTable.Columns.Add("DisplayMember")
         dataTable.Columns.Add("ValueMember")
         For Each country As String In CountryList
-            ' Every entry must contain ":", or indexing part 1 throws.
-            dataTable.Rows.Add(country.Split(":")(0), country.Split(":")(1))
+            ' An entry without ":" is skipped.
+            If country.Contains(":") Then dataTable.Rows.Add(country.Split(":")(0), country.Split(":")(1))
         Next
         Opt_Country.DisplayMember = "DisplayMember"
         Opt_Country.ValueMember = "ValueMember"

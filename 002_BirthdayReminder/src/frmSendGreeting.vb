@@ -140,7 +140,9 @@ Public Class frmSendGreeting
     End Sub
 
     Private Sub Opt_FontSize_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Opt_FontSize.SelectedIndexChanged
-        ' A size must already be selected. "24 pt" splits to "24", which parses to 24.
+        ' A size must already be selected. "24 pt" splits to "24", which parses to 24. As in
+        ' SetFont, a selection that spans several fonts is left unchanged.
+        If Inp_Message.SelectionFont Is Nothing Then Exit Sub
         Dim font As Font = New Font(Inp_Message.SelectionFont.FontFamily, Single.Parse(Opt_FontSize.SelectedItem.Split(" ")(0)), GetFontStyle(), GraphicsUnit.Point)
         Inp_Message.SelectionFont = font
     End Sub
@@ -268,6 +270,7 @@ Public Class frmSendGreeting
             file.Read(aux, 0, file.Length)
             messageContent = New MemoryStream(file.Length)
             messageContent.Write(aux, 0, file.Length)
+            file.Close()
         End If
 
         Dim rtfHtml As Birthday_Reminder.RTFtoHTML = New Birthday_Reminder.RTFtoHTML()

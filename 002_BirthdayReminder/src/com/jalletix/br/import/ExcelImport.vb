@@ -21,6 +21,7 @@ Public Class ExcelImport
             excelApp.Quit()
             excelApp = Nothing
         End If
+        Return True
     End Function
 
     Public Function GetContactNumber(ByVal index As Integer) As String Implements ImportInterface.GetContactNumber

@@ -123,6 +123,7 @@ Public Class GmailImport
 
     Public Function Cleanup() As Boolean Implements ImportInterface.Cleanup
         lineArray = Nothing
+        Return True
     End Function
 
     Private Function GetTokens(ByVal CSVstr As String, Optional ByVal replaceQuote As Boolean = True) As String()

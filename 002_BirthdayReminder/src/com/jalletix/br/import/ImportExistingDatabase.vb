@@ -115,6 +115,7 @@ Public Class ImportExistingDatabase
     Public Function Cleanup() As Boolean Implements ImportInterface.Cleanup
         lineArray = Nothing
         Dbclose()
+        Return True
     End Function
 
     Private Function GetTokens(ByVal CSVstr As String) As String()

@@ -54,6 +54,7 @@ Public Class OnlineImport
 
     Public Function Cleanup() As Boolean Implements ImportInterface.Cleanup
         BOList = Nothing
+        Return True
     End Function
 
     Public Function GetPhotoImage(ByVal index As Integer) As Byte() Implements ImportInterface.GetPhotoImage

@@ -72,6 +72,7 @@ Public Class PopularEventImport
         Dim myStreamReader As New StreamReader(myResponseStream)
         Dim strResult As String
         strResult = myStreamReader.ReadToEnd
+        myHttpWebResponse.Close()
 
         ' Split keeps empty entries. An empty response still yields one record, and a trailing '#'
         ' adds an empty record that is counted.
@@ -81,6 +82,7 @@ Public Class PopularEventImport
 
     Public Function Cleanup() As Boolean Implements ImportInterface.Cleanup
         lineArray = Nothing
+        Return True
     End Function
 
     Private Function GetTokens(ByVal CSVstr As String) As String()

@@ -19,9 +19,9 @@ Public Class YahooImport
     ''' <remarks>
     ''' </remarks>
     Public Function Cleanup() As Boolean Implements ImportInterface.Cleanup
-        ' Get calls read lineArray, so ParseFile must run again after this. With no Return
-        ' statement the result is always False.
+        ' Get calls read lineArray, so ParseFile must run again after this.
         lineArray = Nothing
+        Return True
     End Function
     ''' <summary>
     '''  Gets the contactNumber of the beneficiary at a given index. This would be the number on which the beneficiary would be wished on his/her event. This could be the mobile, home or work number. 
@@ -220,6 +220,7 @@ Public Class YahooImport
                 ' The header must match the Yahoo! export exactly, because every getter reads
                 ' columns by position.
                 If (count = 1 And Not (line = "First,Middle,Last,Nickname,Email,Category,Distribution Lists,Yahoo! ID,Home,Work,Pager,Fax,Mobile,Other,Yahoo! Phone,Primary,Alternate Email 1,Alternate Email 2,Personal Website,Business Website,Title,Company,Work Address,Work City,Work County,Work PIN Code,Work Country,Home Address,Home Town,Home County,Home PIN Code,Home Country,Birthday,Anniversary,Custom 1,Custom 2,Custom 3,Custom 4,Comments,Messenger ID1,Messenger ID2,Messenger ID3,Messenger ID4,Messenger ID5,Messenger ID6,Messenger ID7,Messenger ID8,Messenger ID9,Skype ID,IRC ID,ICQ ID,Google ID,MSN ID,AIM ID,QQ ID")) Then
+                    streamReader.Close()
                     Err.Raise(6000, "YahooImport", "Invalid Yahoo! CSV File. Please export a proper file from Yahoo!. Make sure you use Yahoo! CSV format to export.")
                 End If
                 ' Grows the array by one per line. The upper bound count leaves a spare slot for
@@ -240,10 +241,20 @@ Public Class YahooImport
     End Function
 
     Private Function GetTokens(ByVal CSVstr As String) As String()
-        ' Quotes are removed before splitting, so a comma inside a quoted value still splits it
-        ' and moves every later column by one.
-        CSVstr = CSVstr.Replace("""", "")
-        Return CSVstr.Split(",".ToCharArray())
+        ' Splits on every comma outside quotes, and removes the quotes.
+        Dim tokens As New List(Of String), token As String = "", quoted As Boolean = False
+        For Each c As Char In CSVstr
+            If c = """"c Then
+                quoted = Not quoted
+            ElseIf c = ","c And Not quoted Then
+                tokens.Add(token)
+                token = ""
+            Else
+                token &= c
+            End If
+        Next
+        tokens.Add(token)
+        Return tokens.ToArray()
     End Function
 
     Public Function GetPhotoImage(ByVal index As Integer) As Byte() Implements ImportInterface.GetPhotoImage

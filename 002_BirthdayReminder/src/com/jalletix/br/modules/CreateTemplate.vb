@@ -12,6 +12,19 @@ Public Class CreateTemplate
     Dim templateName As String
 
     ''' <summary>
+    ''' The main form, taken on the UI thread: ExportTemplate sets its status and cursor through
+    ''' Invoke.
+    ''' </summary>
+    Dim controller As frmController
+
+    Private Delegate Sub SetStatusCallback(ByVal text As String, ByVal cursor As Cursor)
+
+    Private Sub SetStatus(ByVal text As String, ByVal cursor As Cursor)
+        controller.StatusStrip.Items.Item(0).Text = text
+        controller.Cursor = cursor
+    End Sub
+
+    ''' <summary>
     ''' Saves default template on file. Default template has some columns and sample data filled
     ''' </summary>
     ''' <remarks></remarks>
@@ -20,6 +33,7 @@ Public Class CreateTemplate
         frmController.TemplateDialog.Title = "Select path for Import Template"
         frmController.TemplateDialog.ShowDialog()
         templateName = frmController.TemplateDialog.FileName
+        controller = frmController
         ' An empty file name skips creation.
         If (templateName <> "") Then
             frmController.StatusStrip.Items.Item(0).Text = "Creating Template..."
@@ -32,7 +46,7 @@ Public Class CreateTemplate
     End Sub
     Private Sub ExportTemplate()
         On Error GoTo errH
-        frmController.Cursor = Cursors.WaitCursor
+        controller.Invoke(New SetStatusCallback(AddressOf SetStatus), "Creating Template...", Cursors.WaitCursor)
 
         Dim xlApp As Excel.Application = New Excel.ApplicationClass
         Trace.TraceInformation("Template name: " + templateName)
@@ -56,15 +70,14 @@ Public Class CreateTemplate
         XlBook.SaveAs(templateName)
         ' Excel is left open and visible so the user can fill in the saved template.
         xlApp.Visible = True
-        frmController.Cursor = Cursors.Default
         Trace.TraceInformation("Completed everything")
-        frmController.StatusStrip.Items.Item(0).Text = "Template created at " + templateName
+        controller.Invoke(New SetStatusCallback(AddressOf SetStatus), "Template created at " + templateName, Cursors.Default)
         Exit Sub
 ' Every error lands here, and the cursor is reset so the form does not stay in wait mode.
 errH:
         Trace.TraceWarning(Err.Description)
-        frmController.StatusStrip.Items.Item(0).Text = Err.Description
-        frmController.Cursor = Cursors.Default
+        If xlApp IsNot Nothing Then xlApp.Quit()
+        controller.Invoke(New SetStatusCallback(AddressOf SetStatus), Err.Description, Cursors.Default)
     End Sub
 
 End Class
