@@ -40,4 +40,19 @@ Public Class CalendarTests
             Assert.Equal("10", cal.GetPanel(New DateTime(2026, 12, 10)).Title)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub ADayImageIsDrawnWithoutItsTransparentColour()
+        Using form As New Form(), panel As New AIDayPanel(), image As New Drawing.Bitmap(2, 1)
+            image.SetPixel(0, 0, Drawing.Color.White)
+            image.SetPixel(1, 0, Drawing.Color.Red)
+            panel.Image = image
+            panel.ImageTransparentColor = Drawing.Color.Red
+            form.Controls.Add(panel)
+            form.Show()
+            panel.Refresh()
+            Assert.Equal(255, CInt(image.GetPixel(0, 0).A))
+            Assert.Equal(0, CInt(image.GetPixel(1, 0).A))
+        End Using
+    End Sub
 End Class

@@ -212,6 +212,9 @@ Public Class OnlineTests
                 If Not updater.HasExited Then updater.Kill()
             End Try
         End Using
+        Updater.OnlineUtil.ProxyServer = "127.0.0.1"
+        Updater.OnlineUtil.ProxyPort = CStr(server.Port)
+        Assert.Equal("What is new in this update.", Updater.OnlineUtil.GetDateFromURLUsingGET("http://www.welnerio.com/birthday_reminder/components/readme.txt"))
         Assert.NotEmpty(IO.Directory.GetFiles(components))
         For Each component As String In IO.Directory.GetFiles(components)
             Assert.Equal(IO.File.ReadAllBytes(component), IO.File.ReadAllBytes(IO.Path.Combine(folder, IO.Path.GetFileName(component))))

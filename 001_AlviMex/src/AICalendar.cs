@@ -343,6 +343,7 @@ namespace AlviMex
             int months = System.Convert.ToInt16(oVal);
             if (aType == 0) months = -months;
             qDate = qDate.AddMonths(months);
+            _CurrentRow = null;
             SetDisplayDate(qDate.Year, qDate.Month);
             if (CalendarMonthChange != null) CalendarMonthChange(this, e);
         }

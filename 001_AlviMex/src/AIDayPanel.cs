@@ -321,7 +321,7 @@ namespace AlviMex
 
                 // MakeTransparent changes the assigned bitmap in place, so the caller's Image
                 // object is altered on every paint.
-                DayImage.MakeTransparent();
+                DayImage.MakeTransparent(_ImageTransparentColor);
                 // The icon is anchored 20 px from the right edge, so it follows the cell width.
                 g.DrawImage(DayImage, new Rectangle(this.Width - 20, 7, 12, 12));
             }

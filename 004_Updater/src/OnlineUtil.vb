@@ -45,7 +45,7 @@ Public Class OnlineUtil
         filestream.Close()
 
         Dim out As String
-        out = System.Text.Encoding.ASCII.GetString(bytes)
+        out = System.Text.Encoding.ASCII.GetString(bytes, 0, len)
         file = Nothing
         Return out
     End Function

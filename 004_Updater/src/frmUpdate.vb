@@ -37,7 +37,7 @@ Public Class frmUpdate
 
         End Try
         Try
-            OnlineUtil.ProxyPassword = My.Application.CommandLineArgs(3).Split(":")(1)
+            OnlineUtil.ProxyPassword = My.Application.CommandLineArgs(3).Split(New Char() {":"c}, 2)(1)
         Catch ex As Exception
 
         End Try
@@ -67,7 +67,7 @@ Public Class frmUpdate
             MsgBox("Unable to start Birthday Reminder. Please start Birthday Reminder manually. Error is:" & vbCrLf & ex.Message)
         End Try
         status = True
-        Me.Close()
+        Me.Invoke(New MethodInvoker(AddressOf Me.Close))
     End Sub
 
     Private Function GetComponentPath(ByVal name As String) As String
@@ -99,7 +99,7 @@ Public Class frmUpdate
             Dim d As New SetProgressCallback(AddressOf SetProgress)
             Me.Invoke(d, New Object() {value})
         Else
-            Me.UpdateProgress.Value = Me.UpdateProgress.Value + value
+            Me.UpdateProgress.Value = Math.Min(Me.UpdateProgress.Maximum, Me.UpdateProgress.Value + value)
         End If
     End Sub
 
