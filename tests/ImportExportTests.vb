@@ -138,7 +138,8 @@ Public Class ImportExportTests
         Dim lines As String() = IO.File.ReadAllLines(exported)
         Assert.Equal("Name,E-mail,Notes", lines(0))
         Assert.DoesNotContain("~", lines.Last())
-        Assert.Contains("Gm Ben,ben@example.org,""Birthday: " & New Date(1983, 4, 19).ToShortDateString() & """", lines)
+        Assert.Contains("""Gm Ben"",ben@example.org,""Birthday: " & New Date(1983, 4, 19).ToShortDateString() & """", lines)
+        Assert.Contains("""Gm Cal, Jr."",cal@example.org,""Birthday: " & New Date(1984, 5, 20).ToShortDateString() & """", lines)
     End Sub
 
     <Fact>

@@ -28,11 +28,11 @@ ErrorHandle:
     Public Sub WriteBO(ByVal bo As EventBO) Implements ExportInterface.WriteBO
         Dim str As String = ""
 
-        str &= bo.eventName
+        str &= """" & bo.eventName & """"
         str &= ","
         str &= bo.emailAddress
-        ' The notes are quoted so a comma in the type or date stays in one column, e.g. "Birthday:
-        ' 01/02/2000".
+        ' The name and the notes are quoted so a comma in them stays in one column, e.g.
+        ' "Birthday: 01/02/2000".
         str &= ",""" & bo.eventType & ": " & bo.eventDate.ToShortDateString & """"
         str &= vbNewLine
 
