@@ -403,7 +403,7 @@ namespace AlviMex
         }
 
         public delegate void DayPanelDoubleClickHandler(System.Object sender, System.EventArgs e, AIDayPanelEventArgs DayPanelArgs);
-        DayPanelDoubleClickHandler DayPanelDoublelClickEvent;
+        DayPanelDoubleClickHandler DayPanelDoubleClickEvent;
 
         [Category("Day Panel")]
         [Description("Raised when a Day Panel is double clicked")]
@@ -411,19 +411,19 @@ namespace AlviMex
         {
             add
             {
-                DayPanelDoublelClickEvent += value;
+                DayPanelDoubleClickEvent += value;
             }
             remove
             {
-                DayPanelDoublelClickEvent -= value;
+                DayPanelDoubleClickEvent -= value;
             }
         }
 
         private void backPanel_DoubleClick(object sender, EventArgs e)
         {
-            if (DayPanelDoublelClickEvent != null)
+            if (DayPanelDoubleClickEvent != null)
             {
-                DayPanelDoublelClickEvent(this, e, new AIDayPanelEventArgs(this));
+                DayPanelDoubleClickEvent(this, e, new AIDayPanelEventArgs(this));
             }
         }
 

@@ -212,19 +212,15 @@ namespace AlviMex
 			// 
 			// menuNavigate
 			// 
-			ToolStripItemCollection _temp_0 = this.menuNavigate.Items;
-			ToolStripItem[] _temp_toolstrip_0 = new ToolStripItem[] 
-			{ this.navigateForwardToolStripMenuItem, this.toolStripSeparator1, this.navigateBackwardToolStripMenuItem };
-			_temp_0.AddRange(_temp_toolstrip_0);
+			this.menuNavigate.Items.AddRange(new System.Windows.Forms.ToolStripItem[] {
+			this.navigateForwardToolStripMenuItem, this.toolStripSeparator1, this.navigateBackwardToolStripMenuItem});
 			this.menuNavigate.Name = "contextMenuStrip1";
 			this.menuNavigate.Size = new System.Drawing.Size(178, 54);
 			// 
 			// navigateForwardToolStripMenuItem
 			// 
-			ToolStripItemCollection _temp_1 = this.navigateForwardToolStripMenuItem.DropDownItems;
-			ToolStripItem[] _temp_toolstrip_1 = new ToolStripItem[] 
-			{ this.menuForward1, this.menuForward2, this.menuForward3 };
-			_temp_1.AddRange(_temp_toolstrip_1);
+			this.navigateForwardToolStripMenuItem.DropDownItems.AddRange(new System.Windows.Forms.ToolStripItem[] {
+			this.menuForward1, this.menuForward2, this.menuForward3});
 			this.navigateForwardToolStripMenuItem.ForeColor = System.Drawing.Color.Black;
 			this.navigateForwardToolStripMenuItem.Name = "navigateForwardToolStripMenuItem";
 			this.navigateForwardToolStripMenuItem.Size = new System.Drawing.Size(177, 22);
@@ -261,10 +257,8 @@ namespace AlviMex
 			// 
 			// navigateBackwardToolStripMenuItem
 			// 
-			ToolStripItemCollection _temp_2 = this.navigateBackwardToolStripMenuItem.DropDownItems;
-			ToolStripItem[] _temp_toolstrip_2 = new ToolStripItem[] 
-			{ this.menuBack1, this.menuBack2, this.menuBack3 };
-			_temp_2.AddRange(_temp_toolstrip_2);
+			this.navigateBackwardToolStripMenuItem.DropDownItems.AddRange(new System.Windows.Forms.ToolStripItem[] {
+			this.menuBack1, this.menuBack2, this.menuBack3});
 			this.navigateBackwardToolStripMenuItem.ForeColor = System.Drawing.Color.Black;
 			this.navigateBackwardToolStripMenuItem.Name = "navigateBackwardToolStripMenuItem";
 			this.navigateBackwardToolStripMenuItem.Size = new System.Drawing.Size(177, 22);
