@@ -23,7 +23,7 @@ Public NotInheritable Class frmAbout
         Try
             ' Null characters and surrounding whitespace are stripped so that a padded reply still
             ' matches the running version exactly.
-            lastestVersion = modules.OnlineUtil.GetDateFromURLUsingGET("http://www.updates.example/birthday_reminder/CurrentVersion.asp").Replace(Chr(0), "").Trim
+            lastestVersion = modules.OnlineUtil.GetDataFromURLUsingGET("http://www.updates.example/birthday_reminder/CurrentVersion.asp").Replace(Chr(0), "").Trim
 
         Catch ex As Exception
 

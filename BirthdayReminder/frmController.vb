@@ -86,13 +86,13 @@ Public Class frmController
     End Sub
 
     '--------------------------------------------------
-    'Name       : MDIParent1_Load
+    'Name       : frmController_Load
     'Parameters : Byval sender as System.Object, ByVal e As System.EventArgs
     'Purpose    : One of the first events to be raised when the application starts.
     'Returns    : None
     'See        : System.Load
     '--------------------------------------------------
-    Private Sub MDIParent1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmController_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         UpdateStatus("Initialising Application...")
         If System.Environment.GetCommandLineArgs().Length > 1 Then
             'App was executed from system startup. Start the app silently in system tray
@@ -839,7 +839,7 @@ Public Class frmController
             If status.AutoUpdate Or showError Then
                 Dim result As DialogResult
                 result = DialogResult.None
-                Dim updVer As New String(com.jalletix.br.modules.OnlineUtil.GetDateFromURLUsingGET("http://www.vendor.example/birthday_reminder/CurrentVersion.asp").Replace(Chr(0), "").Trim().ToCharArray())
+                Dim updVer As New String(com.jalletix.br.modules.OnlineUtil.GetDataFromURLUsingGET("http://www.vendor.example/birthday_reminder/CurrentVersion.asp").Replace(Chr(0), "").Trim().ToCharArray())
                 If updVer <> Application.ProductVersion Then
                     If result = DialogResult.None Then
                         result = frmUpdate.ShowDialog
@@ -868,7 +868,7 @@ Public Class frmController
         Try
             If status.AutoUpdate Or showError Then
                 Dim snVer As FileVersionInfo = FileVersionInfo.GetVersionInfo(Application.StartupPath & "\Updater.exe")
-                Dim updVer As New String(com.jalletix.br.modules.OnlineUtil.GetDateFromURLUsingGET("http://www.vendor.example/birthday_reminder/updaterversion.asp").Replace(Chr(0), "").Trim().ToCharArray())
+                Dim updVer As New String(com.jalletix.br.modules.OnlineUtil.GetDataFromURLUsingGET("http://www.vendor.example/birthday_reminder/updaterversion.asp").Replace(Chr(0), "").Trim().ToCharArray())
                 If updVer <> snVer.ProductVersion Then
                     snVer = Nothing
                     result = frmUpdate.ShowDialog

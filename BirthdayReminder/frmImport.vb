@@ -241,7 +241,7 @@ L1:     instance.Cleanup()
 
             ' The reply is split on "#" into "Name:code" entries. Any failure falls back to the
             ' built-in list.
-            CountryList = GetDateFromURLUsingGET("http://www.eventfeed.example/birthday_reminder/SupportedCountries.asp").Split("#")
+            CountryList = GetDataFromURLUsingGET("http://www.eventfeed.example/birthday_reminder/SupportedCountries.asp").Split("#")
 
         Catch ex As Exception
             CountryList = StaticCountryList

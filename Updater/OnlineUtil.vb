@@ -8,7 +8,7 @@ Public Class OnlineUtil
     Public Shared ProxyPort As String
     Public Shared ProxyUser As String
     Public Shared ProxyPassword As String
-    Public Shared Function GetDateFromURLUsingGET(ByVal url As String) As String
+    Public Shared Function GetDataFromURLUsingGET(ByVal url As String) As String
         Dim file As System.Net.HttpWebRequest
         file = Net.WebRequest.Create(url)
         With file

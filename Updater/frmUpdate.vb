@@ -15,7 +15,7 @@ Public Class frmUpdate
         End If
     End Sub
 
-    Private Sub frmUpdate_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Shown
+    Private Sub frmUpdate_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Shown
         Dim t As New Threading.Thread(AddressOf UpdateApplication)
         t.Start()
     End Sub
@@ -45,7 +45,7 @@ Public Class frmUpdate
 
         Try
             SetLabel("Reading update information...")
-            Dim output As String = OnlineUtil.GetDateFromURLUsingGET("http://www.welnerio.com/birthday_reminder/update-config.xml").Trim()
+            Dim output As String = OnlineUtil.GetDataFromURLUsingGET("http://www.welnerio.com/birthday_reminder/update-config.xml").Trim()
             Dim doc As New Xml.XmlDocument
             Dim x As Xml.XmlNode
             Dim attrs As Xml.XmlAttributeCollection

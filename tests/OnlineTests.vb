@@ -214,7 +214,7 @@ Public Class OnlineTests
         End Using
         Updater.OnlineUtil.ProxyServer = "127.0.0.1"
         Updater.OnlineUtil.ProxyPort = CStr(server.Port)
-        Assert.Equal("What is new in this update.", Updater.OnlineUtil.GetDateFromURLUsingGET("http://www.welnerio.com/birthday_reminder/components/readme.txt"))
+        Assert.Equal("What is new in this update.", Updater.OnlineUtil.GetDataFromURLUsingGET("http://www.welnerio.com/birthday_reminder/components/readme.txt"))
         Assert.NotEmpty(IO.Directory.GetFiles(components))
         For Each component As String In IO.Directory.GetFiles(components)
             Assert.Equal(IO.File.ReadAllBytes(component), IO.File.ReadAllBytes(IO.Path.Combine(folder, IO.Path.GetFileName(component))))

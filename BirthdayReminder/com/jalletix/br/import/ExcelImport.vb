@@ -101,7 +101,6 @@ Public Class ExcelImport
     Private Function ValidateExcelSheet(ByVal excelApp As Excel.Application) As Boolean
         ' Any error while reading the header cells makes the sheet invalid instead of propagating.
         On Error GoTo EH
-        Dim dBoolean As System.DateTime = Nothing
         Dim strHdrContactNumber As String
         Dim strHdrEventName As String
         Dim strHdrEventDate As String

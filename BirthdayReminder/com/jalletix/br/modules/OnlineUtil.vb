@@ -9,7 +9,7 @@ Namespace com.jalletix.br.modules
 ''' </summary>
 Public Class OnlineUtil
 
-    Public Shared Function GetDateFromURLUsingGET(ByVal url As String) As String
+    Public Shared Function GetDataFromURLUsingGET(ByVal url As String) As String
         Dim request As HttpWebRequest = CType(WebRequest.Create(url), HttpWebRequest)
         request.Method = "GET"
         request.KeepAlive = False

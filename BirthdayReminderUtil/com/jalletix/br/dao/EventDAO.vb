@@ -14,7 +14,7 @@ Public Class EventDAO
     ''' </summary>
     Private Shared _instance As EventDAO
 
-    Private _allEvents2 As DataTable
+    Private _allEvents As DataTable
     Private _NewEventId As Integer = 0
 
     Public Shared Function GetInstance() As EventDAO
@@ -22,21 +22,21 @@ Public Class EventDAO
         ' data.
         If _instance Is Nothing Then
             _instance = New EventDAO
-            _instance._allEvents2 = New DataTable("EVENTS")
+            _instance._allEvents = New DataTable("EVENTS")
             ' EventId is added with no type and so holds strings, which is why the Select filters
             ' below quote the id, e.g. "EventId='5'".
-            Dim dc As DataColumn = _instance._allEvents2.Columns.Add("EventId")
+            Dim dc As DataColumn = _instance._allEvents.Columns.Add("EventId")
             dc.Unique = True
-            _instance._allEvents2.PrimaryKey = New DataColumn() {dc}
-            _instance._allEvents2.Columns.Add("EventName")
-            _instance._allEvents2.Columns.Add("EventType")
-            _instance._allEvents2.Columns.Add("EventDate", System.Type.GetType("System.DateTime"))
+            _instance._allEvents.PrimaryKey = New DataColumn() {dc}
+            _instance._allEvents.Columns.Add("EventName")
+            _instance._allEvents.Columns.Add("EventType")
+            _instance._allEvents.Columns.Add("EventDate", System.Type.GetType("System.DateTime"))
             ' CheckDate holds the event's month and day in the year the row was cached, so date
             ' lookups match anniversaries rather than the original date.
-            _instance._allEvents2.Columns.Add("CheckDate", System.Type.GetType("System.DateTime"))
+            _instance._allEvents.Columns.Add("CheckDate", System.Type.GetType("System.DateTime"))
             ' Read back below as "bo"; DataColumnCollection name lookup ignores case, so both
             ' spellings reach this column.
-            _instance._allEvents2.Columns.Add("BO", System.Type.GetType("BirthdayReminderUtil.com.jalletix.br.bo.EventBO"))
+            _instance._allEvents.Columns.Add("BO", System.Type.GetType("BirthdayReminderUtil.com.jalletix.br.bo.EventBO"))
 
         End If
         Return _instance
@@ -48,7 +48,7 @@ Public Class EventDAO
     ''' </summary>
     Public Function getEventBO(ByVal personId As Integer) As EventBO
         Dim eventBO As New EventBO
-        Dim rows As DataRow() = _allEvents2.Select("EventId='" + personId.ToString + "'")
+        Dim rows As DataRow() = _allEvents.Select("EventId='" + personId.ToString + "'")
 
         If rows IsNot Nothing AndAlso rows.Length > 0 Then
             eventBO = rows(0).Item("bo")
@@ -63,7 +63,7 @@ Public Class EventDAO
         name = name.Replace("'", "''")
         ' Exact match only; when several events share a name, the first row found wins, and
         ' Nothing is returned when none match.
-        Dim rows As DataRow() = _allEvents2.Select("EventName='" + name + "'")
+        Dim rows As DataRow() = _allEvents.Select("EventName='" + name + "'")
 
         If rows IsNot Nothing AndAlso rows.Length > 0 Then
             result = rows(0).Item("bo")
@@ -98,7 +98,7 @@ Public Class EventDAO
 
         ' Returns Nothing, not an empty array, when no cached anniversary falls on eventDate.
         ' CheckDate holds this year's anniversary, so eventDate is moved into this year.
-        Dim rows As DataRow() = _allEvents2.Select("CheckDate='" + eventDate.AddYears(Date.Today.Year - eventDate.Year) + "'")
+        Dim rows As DataRow() = _allEvents.Select("CheckDate='" + eventDate.AddYears(Date.Today.Year - eventDate.Year) + "'")
         If rows IsNot Nothing AndAlso rows.Length > 0 Then
             ReDim eventBOList(rows.Length - 1)
             For i As Integer = 0 To rows.Length - 1
@@ -115,7 +115,7 @@ Public Class EventDAO
         Dim eventBOList As EventBO() = Nothing
         Dim index As Integer = 0
 
-        Dim rows As DataRow() = _allEvents2.Select()
+        Dim rows As DataRow() = _allEvents.Select()
         For Each row As DataRow In rows
             eventBO = row.Item("bo")
             ' Moves the anniversary into the current year, so dt1 is days until it: negative once
@@ -165,7 +165,7 @@ Public Class EventDAO
         Dim eventBOList As EventBO() = Nothing
         Dim index As Integer = 0
 
-        Dim rows As DataRow() = _allEvents2.Select()
+        Dim rows As DataRow() = _allEvents.Select()
         For Each row As DataRow In rows
             eventBO = row.Item("bo")
             Dim eDate As Date = eventBO.eventDate.AddYears(dt.Year - eventBO.eventDate.Year)
@@ -187,7 +187,7 @@ Public Class EventDAO
         Dim eventBOList As EventBO() = Nothing
         Dim index As Integer = 0
 
-        Dim rows As DataRow() = _allEvents2.Select()
+        Dim rows As DataRow() = _allEvents.Select()
         For Each row As DataRow In rows
             eventBO = row.Item("bo")
             Dim eDate As Date = eventBO.eventDate.AddYears(Date.Today.Year - eventBO.eventDate.Year)
@@ -231,7 +231,7 @@ Public Class EventDAO
         Dim dateCheck As Boolean
         Dim months As String() = {"January", "February", "March", "April", "May", "June", "July", "August", "September", "October", "November", "December"}
 
-        Dim rows As DataRow() = _allEvents2.Select()
+        Dim rows As DataRow() = _allEvents.Select()
         For Each row As DataRow In rows
             eventBO = row.Item("bo")
 
@@ -307,7 +307,7 @@ Public Class EventDAO
         If resultSet IsNot Nothing Then
             ' The cache row is added only after the database update, so an exception from Update
             ' leaves the cache untouched.
-            _allEvents2.Rows.Add(New Object() {bo.personId, bo.eventName, bo.eventType, bo.eventDate, bo.eventDate.AddYears(Date.Today.Year - bo.eventDate.Year), bo})
+            _allEvents.Rows.Add(New Object() {bo.personId, bo.eventName, bo.eventType, bo.eventDate, bo.eventDate.AddYears(Date.Today.Year - bo.eventDate.Year), bo})
         End If
         Return True
     End Function
@@ -326,7 +326,7 @@ Public Class EventDAO
                 resultSet.AddBIRTHDAYRow(bo.eventName, bo.eventType, bo.eventDate, bo.contactNumber, bo.emailAddress, bo.photoPath, bo.remindOn, bo.useYear, bo.showHint, bo.Photo)
                 Trace.TraceInformation("Inserted Event in database")
                 bo.personId = NewEventId
-                _allEvents2.Rows.Add(New Object() {bo.personId, bo.eventName, bo.eventType, bo.eventDate, bo.eventDate.AddYears(Date.Today.Year - bo.eventDate.Year), bo})
+                _allEvents.Rows.Add(New Object() {bo.personId, bo.eventName, bo.eventType, bo.eventDate, bo.eventDate.AddYears(Date.Today.Year - bo.eventDate.Year), bo})
             End If
         Next
         adapter.Update(resultSet)
@@ -340,7 +340,7 @@ Public Class EventDAO
         resultSet = adapter.GetAllEvents()
         For Each bo As EventBO In boList
             If bo IsNot Nothing Then
-                Dim rows As DataRow() = _allEvents2.Select("EventId='" + bo.personId.ToString + "'")
+                Dim rows As DataRow() = _allEvents.Select("EventId='" + bo.personId.ToString + "'")
                 ' An id missing from the cache falls back to the first database row with the same
                 ' name and type.
                 If rows.Length = 0 Then
@@ -351,7 +351,7 @@ Public Class EventDAO
                 row1 = Me.CopyBO(bo, row1)
 
                 Trace.TraceInformation("Updated Event in database")
-                Dim row2 As DataRow = _allEvents2.Rows.Find(bo.personId)
+                Dim row2 As DataRow = _allEvents.Rows.Find(bo.personId)
                 With row2
                     .BeginEdit()
                     .Item("EventName") = bo.eventName
@@ -377,7 +377,7 @@ Public Class EventDAO
         Dim resultSet As New BirthdayReminderDataSet.BIRTHDAYDataTable
         Dim row1 As BirthdayReminderDataSet.BIRTHDAYRow
 
-        Dim rows As DataRow() = _allEvents2.Select("EventId='" + bo.personId.ToString + "'")
+        Dim rows As DataRow() = _allEvents.Select("EventId='" + bo.personId.ToString + "'")
         ' With the id unknown to the cache, the event is found by name and type and its database
         ' id taken over.
         If rows.Length <> 0 Then
@@ -391,7 +391,7 @@ Public Class EventDAO
         row1 = Me.CopyBO(bo, row1)
         adapter.Update(resultSet)
         Trace.TraceInformation("Updated Event in database")
-        Dim row As DataRow = _allEvents2.Rows.Find(bo.personId)
+        Dim row As DataRow = _allEvents.Rows.Find(bo.personId)
         With row
             .BeginEdit()
             .Item("EventName") = bo.eventName
@@ -418,7 +418,7 @@ Public Class EventDAO
         row.Delete()
         adapter.Update(resultSet)
 
-        _allEvents2.Rows.Remove(_allEvents2.Rows.Find(bo.personId))
+        _allEvents.Rows.Remove(_allEvents.Rows.Find(bo.personId))
         Trace.TraceInformation("Deleted Event from database")
         Return True
     End Function
@@ -451,7 +451,7 @@ Public Class EventDAO
         If oneDaySet IsNot Nothing Then
             For i As Integer = 0 To (oneDaySet.Count() - 1)
                 eventBO = MapDBColumesToBO(oneDaySet, i)
-                _allEvents2.Rows.Add(New Object() {eventBO.personId, eventBO.eventName, eventBO.eventType, eventBO.eventDate, eventBO.eventDate.AddYears(Date.Today.Year - eventBO.eventDate.Year), eventBO})
+                _allEvents.Rows.Add(New Object() {eventBO.personId, eventBO.eventName, eventBO.eventType, eventBO.eventDate, eventBO.eventDate.AddYears(Date.Today.Year - eventBO.eventDate.Year), eventBO})
             Next
         End If
 
@@ -465,7 +465,7 @@ Public Class EventDAO
 
     Public Function GetAllEvents() As BirthdayReminderUtil.com.jalletix.br.bo.EventBO()
         Dim index As Integer = 0
-        Dim rows As DataRow() = _allEvents2.Select()
+        Dim rows As DataRow() = _allEvents.Select()
         ' With no rows this declares a zero-length array, so callers get an empty array here
         ' rather than Nothing.
         Dim boList(rows.Length - 1) As EventBO
