@@ -73,9 +73,6 @@ Public Class frmExport
     Private Sub ExportContact()
         On Error GoTo errorhandling
         Dim temp As EventBO
-        Dim i As Integer = 0
-
-        Dim count As Integer = 0
 
         UpdateLog("Opening File..." + Me.Inp_FileName.Text + vbNewLine)
         instance.Initialise(Me.Inp_FileName.Text)
@@ -103,7 +100,6 @@ errorhandling:
     End Sub
 
     Private Sub cmdExport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdExport.Click
-        Dim exportclass As ExportInterface = Nothing
         Dim thread As New System.Threading.Thread(AddressOf ExportContact)
         Me.instance = frmController.exportClass
 

@@ -30,8 +30,8 @@ Public Class frmImport
         SelectedCountryValue = Opt_Country.SelectedValue
         Dim t As New System.Threading.Thread(AddressOf importContact)
         instance = frmController.importClass
-        ' The buttons stay disabled while the thread runs. Both the success path and the L1 path
-        ' enable them again.
+        ' The buttons stay disabled while the thread runs. Both the success path and the
+        ' ImportFailed path enable them again.
         cmdCancel.Enabled = False
         cmdImport.Enabled = False
         t.Start()
@@ -105,9 +105,9 @@ Public Class frmImport
 
     Private Sub importContact()
 
-        ' Errors while opening or parsing the source go to L1, which cleans up, enables the
-        ' buttons again and logs the message.
-        On Error GoTo L1
+        ' Errors while opening or parsing the source go to ImportFailed, which cleans up, enables
+        ' the buttons again and logs the message.
+        On Error GoTo ImportFailed
         Dim total As Integer
         Dim errors As Integer = 0
         Dim name As String
@@ -130,13 +130,12 @@ Public Class frmImport
         Dim k As Integer = 0
         Dim eventBO As BirthdayReminderUtil.com.jalletix.br.bo.EventBO
         Dim exists As Boolean
-        Dim x As Integer = 0
 
 
-        For i = x To total - 1
-            ' An error on one row jumps to L0, which logs it, counts it and goes on with the next
-            ' row. Errors raised before the loop go to L1 instead.
-            On Error GoTo L0
+        For i = 0 To total - 1
+            ' An error on one row jumps to RowFailed, which logs it, counts it and goes on with the
+            ' next row. Errors raised before the loop go to ImportFailed instead.
+            On Error GoTo RowFailed
             name = instance.GetEventName(i)
             If name <> "" Then
                 eventBO = CheckDuplicateName(name)
@@ -180,10 +179,11 @@ Public Class frmImport
                 errors = errors + 1
                 Continue For
             End If
-L0:
+RowFailed:
             UpdateLog("Failed..." & Err.Description & ControlChars.NewLine)
             errors = errors + 1
-            ' Resume ends the handling of this error, so an error in a later row comes to L0 too.
+            ' Resume ends the handling of this error, so an error in a later row comes to RowFailed
+            ' too.
             Resume NextRow
 NextRow:
         Next
@@ -206,7 +206,8 @@ NextRow:
         End If
         Exit Sub
 
-L1:     instance.Cleanup()
+ImportFailed:
+        instance.Cleanup()
         EnableButtons()
 
         UpdateLog(Err.Description & ControlChars.NewLine)

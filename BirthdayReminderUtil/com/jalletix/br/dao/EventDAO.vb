@@ -92,9 +92,7 @@ Public Class EventDAO
     End Function
 
     Public Function getEventBOListForDate(ByVal eventDate As DateTime) As BirthdayReminderUtil.com.jalletix.br.bo.EventBO()
-        Dim eventBO As New EventBO
         Dim eventBOList As EventBO() = Nothing
-        Dim index As Integer = 0
 
         ' Returns Nothing, not an empty array, when no cached anniversary falls on eventDate.
         ' CheckDate holds this year's anniversary, so eventDate is moved into this year.
