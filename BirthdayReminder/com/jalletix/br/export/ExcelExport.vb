@@ -33,18 +33,18 @@ ErrorHandle:
     Public Sub WriteBO(ByVal bo As EventBO) Implements ExportInterface.WriteBO
         ' A missing field leaves its cell blank instead of stopping the row.
         If bo.eventName IsNot Nothing Then
-            excelApp.Cells(counter, 1).FormulaR1C1 = bo.eventName
+            excelApp.Cells(counter, modules.Constants.NAME_COLUMN).FormulaR1C1 = bo.eventName
         End If
         If bo.eventType IsNot Nothing Then
-            excelApp.Cells(counter, 2).FormulaR1C1 = bo.eventType
+            excelApp.Cells(counter, modules.Constants.EVENT_TYPE_COLUMN).FormulaR1C1 = bo.eventType
         End If
         ' The date is written as day/month/year text, e.g. 05/03/1990 for 5 March 1990.
-        excelApp.Cells(counter, 3).FormulaR1C1 = bo.eventDate.ToString("dd/MM/yyyy")
+        excelApp.Cells(counter, modules.Constants.BIRTHDATE_COLUMN).FormulaR1C1 = bo.eventDate.ToString("dd/MM/yyyy")
         If bo.contactNumber IsNot Nothing Then
-            excelApp.Cells(counter, 4).FormulaR1C1 = bo.contactNumber
+            excelApp.Cells(counter, modules.Constants.CELL_NO_COLUMN).FormulaR1C1 = bo.contactNumber
         End If
         If bo.emailAddress IsNot Nothing Then
-            excelApp.Cells(counter, 5).FormulaR1C1 = bo.emailAddress
+            excelApp.Cells(counter, modules.Constants.EMAIL_COLUMN).FormulaR1C1 = bo.emailAddress
         End If
 
         counter = counter + 1
@@ -52,11 +52,11 @@ ErrorHandle:
     End Sub
 
     Public Sub WriteHeader() Implements ExportInterface.WriteHeader
-        excelApp.Cells(1, 1).FormulaR1C1 = "Name"
-        excelApp.Cells(1, 2).FormulaR1C1 = "Event"
-        excelApp.Cells(1, 3).FormulaR1C1 = "Date"
-        excelApp.Cells(1, 4).FormulaR1C1 = "Contact No."
-        excelApp.Cells(1, 5).FormulaR1C1 = "Email"
+        excelApp.Cells(1, modules.Constants.NAME_COLUMN).FormulaR1C1 = "Name"
+        excelApp.Cells(1, modules.Constants.EVENT_TYPE_COLUMN).FormulaR1C1 = "Event"
+        excelApp.Cells(1, modules.Constants.BIRTHDATE_COLUMN).FormulaR1C1 = "Date"
+        excelApp.Cells(1, modules.Constants.CELL_NO_COLUMN).FormulaR1C1 = "Contact No."
+        excelApp.Cells(1, modules.Constants.EMAIL_COLUMN).FormulaR1C1 = "Email"
     End Sub
 End Class
 End Namespace

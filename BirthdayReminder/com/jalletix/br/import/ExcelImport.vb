@@ -25,15 +25,15 @@ Public Class ExcelImport
     End Function
 
     Public Function GetContactNumber(ByVal index As Integer) As String Implements ImportInterface.GetContactNumber
-        Return CType(excelApp.Cells(index + 3, 4).FormulaR1C1, String)
+        Return CType(excelApp.Cells(index + 3, modules.Constants.CELL_NO_COLUMN).FormulaR1C1, String)
     End Function
 
     Public Function GetEmailAddress(ByVal index As Integer) As String Implements ImportInterface.GetEmailAddress
-        Return CType(excelApp.Cells(index + 3, 5).FormulaR1C1, String)
+        Return CType(excelApp.Cells(index + 3, modules.Constants.EMAIL_COLUMN).FormulaR1C1, String)
     End Function
 
     Public Function GetEventDate(ByVal index As Integer) As Date Implements ImportInterface.GetEventDate
-        Dim strEventDate As String = CType(excelApp.Cells(index + 3, 3).FormulaR1C1, String)
+        Dim strEventDate As String = CType(excelApp.Cells(index + 3, modules.Constants.BIRTHDATE_COLUMN).FormulaR1C1, String)
         Dim eventDate As Date = Date.Today
 
         If Not strEventDate = "" Then
@@ -56,11 +56,11 @@ Public Class ExcelImport
     End Function
 
     Public Function GetEventName(ByVal index As Integer) As String Implements ImportInterface.GetEventName
-        Return CType(excelApp.Cells(index + 3, 1).FormulaR1C1, String)
+        Return CType(excelApp.Cells(index + 3, modules.Constants.NAME_COLUMN).FormulaR1C1, String)
     End Function
 
     Public Function GetEventType(ByVal index As Integer) As String Implements ImportInterface.GetEventType
-        Return CType(excelApp.Cells(index + 3, 2).FormulaR1C1, String)
+        Return CType(excelApp.Cells(index + 3, modules.Constants.EVENT_TYPE_COLUMN).FormulaR1C1, String)
     End Function
 
     Public Function GetPhotoPath(ByVal index As Integer) As String Implements ImportInterface.GetPhotoPath
@@ -86,10 +86,10 @@ Public Class ExcelImport
             ' Counts rows down to the first empty Name cell. With names in rows 3 to 7 the loop
             ' stops at i = 8 and returns 5.
             Dim i As Integer = 3
-            Dim strEventName As String = CType(excelApp.Cells(i, 1).FormulaR1C1, String)
+            Dim strEventName As String = CType(excelApp.Cells(i, modules.Constants.NAME_COLUMN).FormulaR1C1, String)
             While (Not strEventName = "")
                 i += 1
-                strEventName = CType(excelApp.Cells(i, 1).FormulaR1C1, String)
+                strEventName = CType(excelApp.Cells(i, modules.Constants.NAME_COLUMN).FormulaR1C1, String)
             End While
             Return i - 3
         Else
@@ -108,11 +108,11 @@ Public Class ExcelImport
         Dim strHdrEmail As String
 
         ' Header text must match exactly, case and punctuation included, or the file is rejected.
-        strHdrEventName = CType(excelApp.Cells(1, 1).FormulaR1C1, String)
-        strHdrEventType = CType(excelApp.Cells(1, 2).FormulaR1C1, String)
-        strHdrEventDate = CType(excelApp.Cells(1, 3).FormulaR1C1, String)
-        strHdrContactNumber = CType(excelApp.Cells(1, 4).FormulaR1C1, String)
-        strHdrEmail = CType(excelApp.Cells(1, 5).FormulaR1C1, String)
+        strHdrEventName = CType(excelApp.Cells(1, modules.Constants.NAME_COLUMN).FormulaR1C1, String)
+        strHdrEventType = CType(excelApp.Cells(1, modules.Constants.EVENT_TYPE_COLUMN).FormulaR1C1, String)
+        strHdrEventDate = CType(excelApp.Cells(1, modules.Constants.BIRTHDATE_COLUMN).FormulaR1C1, String)
+        strHdrContactNumber = CType(excelApp.Cells(1, modules.Constants.CELL_NO_COLUMN).FormulaR1C1, String)
+        strHdrEmail = CType(excelApp.Cells(1, modules.Constants.EMAIL_COLUMN).FormulaR1C1, String)
 
         '===============Checking the Headers================================
         If (Not strHdrEventName = "Name") Or _

@@ -56,16 +56,16 @@ Public Class CreateTemplate
 
         xlApp.Columns("C:C", System.Reflection.Missing.Value).NumberFormat = "General"
         ' This header order must match NAME_COLUMN to EMAIL_COLUMN in Constants.
-        xlApp.Cells(1, 1).FormulaR1C1 = "Name"
-        xlApp.Cells(1, 2).FormulaR1C1 = "Event"
-        xlApp.Cells(1, 3).FormulaR1C1 = "Date"
-        xlApp.Cells(1, 4).FormulaR1C1 = "Contact No."
-        xlApp.Cells(1, 5).FormulaR1C1 = "Email"
-        xlApp.Cells(2, 1).FormulaR1C1 = "Example Name (Please don't delete this row)"
-        xlApp.Cells(2, 2).FormulaR1C1 = "Birthday"
-        xlApp.Cells(2, 3).FormulaR1C1 = "01/01/2006"
-        xlApp.Cells(2, 4).FormulaR1C1 = "989000000"
-        xlApp.Cells(2, 5).FormulaR1C1 = "support@reminders.example"
+        xlApp.Cells(1, Constants.NAME_COLUMN).FormulaR1C1 = "Name"
+        xlApp.Cells(1, Constants.EVENT_TYPE_COLUMN).FormulaR1C1 = "Event"
+        xlApp.Cells(1, Constants.BIRTHDATE_COLUMN).FormulaR1C1 = "Date"
+        xlApp.Cells(1, Constants.CELL_NO_COLUMN).FormulaR1C1 = "Contact No."
+        xlApp.Cells(1, Constants.EMAIL_COLUMN).FormulaR1C1 = "Email"
+        xlApp.Cells(2, Constants.NAME_COLUMN).FormulaR1C1 = "Example Name (Please don't delete this row)"
+        xlApp.Cells(2, Constants.EVENT_TYPE_COLUMN).FormulaR1C1 = "Birthday"
+        xlApp.Cells(2, Constants.BIRTHDATE_COLUMN).FormulaR1C1 = "01/01/2006"
+        xlApp.Cells(2, Constants.CELL_NO_COLUMN).FormulaR1C1 = "989000000"
+        xlApp.Cells(2, Constants.EMAIL_COLUMN).FormulaR1C1 = "support@reminders.example"
 
         XlBook.SaveAs(templateName)
         ' Excel is left open and visible so the user can fill in the saved template.
